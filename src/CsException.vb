@@ -1,0 +1,31 @@
+Imports System.Configuration
+
+Public Class CsException
+
+    ''' <summary>
+    ''' Phương thức kiểm tra lỗi thiết lập my setting
+    ''' </summary>
+    ''' <param name="ex">Ngoại lệ</param>
+    ''' <returns>boolean</returns>
+    Public Shared Function ErrorOfMySetting(ex As Exception) As Boolean
+        If (ex.HResult = -2146232062 AndAlso ex.[GetType]() = GetType(ConfigurationErrorsException)) Then
+            ' The damaged file's name comes from the inner exception.
+            Dim configEx As ConfigurationErrorsException = DirectCast(ex.InnerException, ConfigurationErrorsException)
+            If (Not String.IsNullOrWhiteSpace(configEx.Filename)) Then
+                System.IO.File.Delete(configEx.Filename)
+                Try
+                    Dim tmp() As String = Environment.GetCommandLineArgs()
+                    ' Drop element 0, the executable path, so the new instance receives only the
+                    ' user's arguments.
+                    tmp = tmp.ToList.GetRange(1, tmp.Count - 1).ToArray
+                    Process.Start($"{Application.StartupPath}/{AppDomain.CurrentDomain.FriendlyName}", String.Join(" ", tmp))
+                Catch
+                End Try
+                ' True once the file is deleted, even if the restart failed.
+                Return True
+            End If
+        End If
+        Return False
+    End Function
+
+End Class

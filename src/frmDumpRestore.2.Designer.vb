@@ -1,0 +1,57 @@
+Partial Class frmDumpRestore
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents SprTableList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprTableList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents BarTotal As DevComponents.DotNetBar.Controls.ProgressBarX
+    Friend WithEvents PnlLog As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents CmsTbl As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 전체Tbl이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SprDBList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprDBList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents PanelEx4 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents lblBackupPath As DevComponents.DotNetBar.LabelX
+    Friend WithEvents PanelEx5 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx6 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx7 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents OptDataPath2 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptDataPath1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents OptBackupDay10 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay9 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay8 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay7 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay6 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay5 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay4 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay3 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay2 As System.Windows.Forms.RadioButton
+    Friend WithEvents OptBackupDay1 As System.Windows.Forms.RadioButton
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX6 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents SplitContainer4 As System.Windows.Forms.SplitContainer
+    Friend WithEvents PnlLoglist As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents LabelX7 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents SprBokwonList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprBokwonList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents CircularBarTbl As DevComponents.DotNetBar.Controls.CircularProgress
+    Friend WithEvents 선택Tbl이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CmsDB As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 선택DB이동 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents CmsBokwon As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 선택한줄삭제 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 전체삭제 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtDBList As System.Windows.Forms.TextBox
+    Friend WithEvents txtTblList As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBokwonListTbl As System.Windows.Forms.TextBox
+    Friend WithEvents txtBokwonListDB As System.Windows.Forms.TextBox
+    Friend WithEvents CircularBarBokwon As DevComponents.DotNetBar.Controls.CircularProgress
+    Friend WithEvents SprLoglist As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents SprLoglist_Sheet1 As FarPoint.Win.Spread.SheetView
+End Class
