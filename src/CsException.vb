@@ -8,9 +8,10 @@ Public Class CsException
     ''' <param name="ex">Ngoại lệ</param>
     ''' <returns>boolean</returns>
     Public Shared Function ErrorOfMySetting(ex As Exception) As Boolean
-        If (ex.HResult = -2146232062 AndAlso ex.[GetType]() = GetType(ConfigurationErrorsException)) Then
-            ' The damaged file's name comes from the inner exception.
-            Dim configEx As ConfigurationErrorsException = DirectCast(ex.InnerException, ConfigurationErrorsException)
+        ' .NET Framework gives HResult -2146232062 and names the damaged file in an inner
+        ' ConfigurationErrorsException; Mono names it on the exception itself, around an XmlException.
+        If ((ex.HResult = -2146232062 OrElse TypeOf ex.InnerException Is Xml.XmlException) AndAlso ex.[GetType]() = GetType(ConfigurationErrorsException)) Then
+            Dim configEx As ConfigurationErrorsException = If(TryCast(ex.InnerException, ConfigurationErrorsException), ex)
             If (Not String.IsNullOrWhiteSpace(configEx.Filename)) Then
                 System.IO.File.Delete(configEx.Filename)
                 Try

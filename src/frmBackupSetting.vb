@@ -112,7 +112,7 @@ Public Class frmBackupSetting
     Private Sub cmdSetAdd_Click(sender As Object, e As EventArgs) Handles cmdSetAdd.Click
 
         '-- 설정 최대개수 초과시
-        If TabSetting.TabCount > 10 Then
+        If TabSetting.TabCount >= 10 Then
             Msg("설정은 최대 10개까지 지정할 수 있습니다.", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If

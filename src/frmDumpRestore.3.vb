@@ -12,8 +12,6 @@ Imports DevComponents.DotNetBar.Controls
 Partial Public Class frmDumpRestore
     Inherits DevComponents.DotNetBar.OfficeForm
 
-    Delegate Sub ThreadControlEnabled(ByVal EnableBool As Boolean)
-
     '2019년 신규 추가된 부분
 #Region "Log 구분 및 로그 Exception"
     Private Sub LogGubunChk()

@@ -20,23 +20,6 @@ Module modbackup
 
     Public setR As SetupRecord
 
-    Private Declare Function GetPrivateProfileString _
-                Lib "kernel32.dll" _
-                Alias "GetPrivateProfileStringA" _
-                (ByVal lpApplicationName As String,
-                ByVal lpKeyName As String, _
-                ByVal lpDefault As String, _
-                ByVal lpReturnedString As System.Text.StringBuilder, _
-                ByVal nSize As Integer, _
-                ByVal lpFileName As String) As Integer
-
-    Private Declare Function WritePrivateProfileString _
-           Lib "kernel32.dll" _
-           Alias "WritePrivateProfileStringA" _
-           (ByVal lpApplicationName As String, _
-           ByVal lpKeyName As String, _
-           ByVal lpString As String, _
-           ByVal lpFileName As String) As Integer
     Public myCon As New MySqlConnection             '사용자 서버 
     Public svCon As New MySqlConnection             '서버
     Public wXmlStr As String = ""
@@ -53,7 +36,6 @@ Module modbackup
         End Try
         ErrorOfMySetting = False
     End Function
-    Public Declare Function GetInputState Lib "user32" () As Integer
     <STAThread>
     Sub main()
         If ErrorOfMySetting() Then Exit Sub
@@ -75,6 +57,9 @@ Module modbackup
             aFrm.ShowDialog()
         ElseIf UBound(args) >= 1 AndAlso args(1) = "C" Then
             Dim aFrm As New frmBackup
+            aFrm.ShowDialog()
+        ElseIf UBound(args) >= 1 AndAlso args(1) = "D" Then
+            Dim aFrm As New frmDumpBackupSetting
             aFrm.ShowDialog()
         ElseIf args.Length > 1 Then
             Dim aFrm As New frmBackup
@@ -389,8 +374,8 @@ Module modbackup
         Dim Con_Server As New MySqlConnection
         Dim svinfo As String
         Try
-            svinfo = "SERVER=203.0.113.10;"
-            svinfo = svinfo & "PORT=3108;"
+            svinfo = "SERVER=" & My.MySettings.Default.UpdateServer & ";"
+            svinfo = svinfo & "PORT=" & My.MySettings.Default.UpdateServerPort & ";"
             svinfo = svinfo & "UID=root;"
             svinfo = svinfo & "PWD=<SERVER_DB_PASSWORD>;"
             svinfo = svinfo & "DATABASE=CPM;"
