@@ -3,9 +3,12 @@
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
 "$here/scripts/build.sh"
-dotnet build "$here/tests/evleDor.Tests.vbproj" -nologo -v q -clp:ErrorsOnly
+dotnet build "$here/tests/evleDor.Tests.vbproj" -nologo -v q -clp:"ErrorsOnly;NoSummary"
 out=$here/tests/bin/Debug/net48
 export MONO_IOMAP=all LANG=ko_KR.UTF-8 PATH="$here/stubs/bin:$PATH"
+# The runner works in the tests' folder: "c:\" and taskschd.msc lead from there to the stand-ins.
+ln -sfn "$here/stubs/bin" "$out/c:\\"
+ln -sf "$here/stubs/bin/taskschd.msc" "$out/taskschd.msc"
 set +e
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$out/xunit.console.exe" "$out/evleDor.Tests.dll" -parallel none "$@" | tee /tmp/evledor-tests.log
 rc=${PIPESTATUS[0]}

@@ -600,7 +600,7 @@ FINISH2:
 
                                                 ''' sql파일 생성후 압축
                                                 Try
-                                                    File.SetLastWriteTime(dumpFilePath, tmpUpdateTime)
+                                                    File.SetLastWriteTime(tmpDumpPath, tmpUpdateTime)
                                                 Catch ex As Exception
                                                     If errMessage.Length < 255 Then
                                                         If errMessage = "" Then
@@ -669,7 +669,7 @@ FINISH2:
                                             (Trim(BackupSet.BackupDateCheckPass) <> "") Then
                                         RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, tableName, tableOption), tmpDumpPath)
                                         Try
-                                            File.SetLastWriteTime(dumpFilePath, If(tmpUpdateTime = Nothing, Date.Now, tmpUpdateTime))
+                                            File.SetLastWriteTime(tmpDumpPath, If(tmpUpdateTime = Nothing, Date.Now, tmpUpdateTime))
                                         Catch ex As Exception
                                             If errMessage.Length < 255 Then
                                                 If errMessage = "" Then
@@ -678,11 +678,6 @@ FINISH2:
                                                     errMessage = errMessage & vbLf & ex.Message
                                                 End If
                                             End If
-                                        End Try
-                                        Try
-                                            File.Delete(tmpDumpPath)
-                                        Catch exErr As Exception
-                                            File.Move(tmpDumpPath, tmpDumpPath & DateTime.Now.ToString("yyyyMMddHHmmss"))
                                         End Try
                                     End If
                                     lblProgress.Text = "(" & cnt & "/" & MyTable.Rows.Count & ") "
@@ -855,7 +850,7 @@ FINISH2:
             Case "INNODB"
                 GetTableEngineOption = "--single-transaction --quick --order-by-primary" 'lock-tables=false
             Case "MYISAM"
-                GetTableEngineOption = "--no-lock --quick --order-by-primary" 'single-transaction 은 사용불가
+                GetTableEngineOption = "--skip-lock-tables --quick --order-by-primary" 'single-transaction 은 사용불가
         End Select
     End Function
     ''' <summary>

@@ -546,9 +546,10 @@ Module modbackup
         End If
     End Sub
     Sub ZipArchiveComressDBFile(ByVal sourceFile As String, ByVal DbName As String, ByVal destinationFile As String, ByVal ZipStr As String)
-        If Dir(destinationFile) <> "" Then Kill(destinationFile)
         ' sourceFile is a folder. The archive is written inside destinationFile as DbName.ZipStr.
-        System.IO.Compression.ZipFile.CreateFromDirectory(sourceFile, destinationFile & "\" & DbName & "." & ZipStr)
+        Dim archive As String = destinationFile & "\" & DbName & "." & ZipStr
+        If Dir(archive) <> "" Then Kill(archive)
+        System.IO.Compression.ZipFile.CreateFromDirectory(sourceFile, archive)
     End Sub
     Dim t As Integer
     Public Sub DoEvents(ByVal EndLoopCount As Integer)
