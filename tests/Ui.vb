@@ -60,6 +60,12 @@ Public Module Ui
     End Sub
 
     ''' <summary>Pumps messages until the condition holds or the time runs out.</summary>
+    Public Sub ForgetShown()
+        Dim text As String = Nothing
+        While Shown.TryDequeue(text)
+        End While
+    End Sub
+
     Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 60) As Boolean
         Dim until = Date.Now.AddSeconds(seconds)
         Do

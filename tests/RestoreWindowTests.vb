@@ -1,0 +1,123 @@
+Imports FarPoint.Win.Spread
+
+''' <summary>Jobs 1 to 3: the restore window (frmDumpRestore), on a backup made by the scheduled backup.</summary>
+Public Class RestoreWindowTests
+    Private Shared ReadOnly Backup As New Lazy(Of String)(Function()
+                                                               Db.MakeSampleDatabase()
+                                                               Dim bk = Db.Folder("restore-source")
+                                                               Db.SaveSettings("백업경로|" & bk & "||백업시간|02:00||백업주기|5||백업리스트|evtest||압축옵션|0||사용안함|0")
+                                                               ScheduledBackupTests.RunScheduled(1)
+                                                               Return bk
+                                                           End Function)
+
+    ''' <summary>Opens the restore window on setting 1, lets the test act on it, then closes it.</summary>
+    Private Shared Sub WithWindow(act As Action(Of frmDumpRestore))
+        Dim bk = Backup.Value
+        Db.SaveSettings("백업경로|" & bk & "||백업시간|02:00||백업주기|5||백업리스트|evtest")
+        Ui.ForgetShown()
+        Ui.Run(Sub()
+                   Dim f As New frmDumpRestore
+                   Try
+                       f.Show()
+                       act(f)
+                   Finally
+                       f.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>Picks backup path 1, its first day and the database evtest.</summary>
+    Private Shared Sub Browse(f As frmDumpRestore)
+        f.OptDataPath1.PerformClick()
+        f.OptBackupDay1.PerformClick()
+        Ui.ClickCell(f.SprDBList, RowOf(f.SprDBList, "DB명칭", "evtest"), 1)
+    End Sub
+
+    Private Shared Function RowOf(grid As FpSpread, tag As String, value As String) As Integer
+        Dim sv = grid.Sheets(0)
+        For r = 0 To sv.RowCount - 1
+            If CStr(sv.Cells(r, sv.Columns(tag).Index).Value) = value Then Return r
+        Next
+        Return -1
+    End Function
+
+    Private Shared Function Column(grid As FpSpread, tag As String) As List(Of String)
+        Dim sv = grid.Sheets(0)
+        Return Enumerable.Range(0, sv.RowCount).Select(Function(r) CStr(sv.Cells(r, sv.Columns(tag).Index).Value)).ToList()
+    End Function
+
+    <Fact>
+    Public Sub BrowsesDaysDatabasesAndTables()
+        WithWindow(Sub(f)
+                       Assert.True(f.OptDataPath1.Visible)
+                       Assert.False(f.OptDataPath2.Visible)
+                       Browse(f)
+                       Assert.Equal("1일차(" & Date.Now.ToString("MM월dd일") & ")", f.OptBackupDay1.Text)
+                       Assert.True(f.OptBackupDay5.Visible)
+                       Assert.False(f.OptBackupDay2.Visible)
+                       Assert.Equal({"evtest"}, Column(f.SprDBList, "DB명칭"))
+                       Assert.Equal({"patient", "visitlog"}, Column(f.SprTableList, "테이블명칭").OrderBy(Function(t) t))
+                       Assert.Equal({".dtz", ".dtz"}, Column(f.SprTableList, "확장자"))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub QueuesTablesAndMarksThem()
+        WithWindow(Sub(f)
+                       Browse(f)
+                       Dim tables = f.SprTableList.Sheets(0), queue = f.SprBokwonList.Sheets(0)
+                       Dim patient = RowOf(f.SprTableList, "테이블명칭", "patient")
+                       Ui.ClickCell(f.SprTableList, patient, 2, twice:=True)
+                       Assert.Equal({"patient"}, Column(f.SprBokwonList, "테이블명칭"))
+                       Assert.Equal("1", queue.Rows(0).Tag)
+                       Assert.IsType(Of Bitmap)(tables.Cells(patient, 0).Value)
+                       Assert.IsType(Of Bitmap)(f.SprDBList.Sheets(0).Cells(0, 0).Value)
+
+                       f.전체Tbl이동.PerformClick()
+                       Assert.Equal({"patient", "visitlog"}, Column(f.SprBokwonList, "테이블명칭").OrderBy(Function(t) t))
+
+                       ' The header's search box finds a row; Delete removes the active row.
+                       Ui.ClickCell(f.SprBokwonList, -1, 1, MouseButtons.Right)
+                       Assert.True(f.TxtBokwonListTbl.Visible)
+                       f.TxtBokwonListTbl.Text = "visit"
+                       Ui.CallHidden(f.TxtBokwonListTbl, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                       Assert.Equal("visitlog", queue.Cells(queue.ActiveRowIndex, 1).Value)
+                       Ui.CallHidden(f.SprBokwonList, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                       Assert.Equal({"patient"}, Column(f.SprBokwonList, "테이블명칭"))
+
+                       Assert.Null(tables.Cells(RowOf(f.SprTableList, "테이블명칭", "visitlog"), 0).Value)
+                       f.전체삭제.PerformClick()
+                       Assert.Equal(0, queue.RowCount)
+                       Assert.Null(tables.Cells(patient, 0).Value)
+                       Assert.Null(f.SprDBList.Sheets(0).Cells(0, 0).Value)
+
+                       ' 취소 resets the lists; a database folder dropped on the restore list then
+                       ' queues each of its backup files once.
+                       f.cmdCancel.PerformClick()
+                       Assert.Equal(0, f.SprDBList.Sheets(0).RowCount)
+                       Browse(f)
+                       Dim folder = Path.Combine(Backup.Value, "1일", "Dump", "evtest")
+                       Dim data As New DataObject(DataFormats.FileDrop, New String() {folder})
+                       Ui.CallHidden(f.SprBokwonList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                       Ui.CallHidden(f.SprBokwonList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                       Assert.Equal({"patient", "visitlog"}, Column(f.SprBokwonList, "테이블명칭").OrderBy(Function(t) t))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RestoresQueuedTablesIntoTheBackupDatabase()
+        Backup.Value.ToString()
+        Query("DROP DATABASE IF EXISTS evtest_backup")
+        WithWindow(Sub(f)
+                       Browse(f)
+                       f.전체Tbl이동.PerformClick()
+                       f.cmdRestore.PerformClick()
+                       Assert.True(Ui.WaitFor(Function() Ui.Shown.Contains("복원이 완료되었습니다.")), "the restore did not end")
+                       Assert.Equal({"OK", "OK"}, Column(f.SprLoglist, "처리사항"))
+                       Assert.Equal({"evtest_backup", "evtest_backup"}, Column(f.SprLoglist, "DB명칭"))
+                       Assert.Equal(100, f.BarTotal.Value)
+                   End Sub)
+        Assert.Equal(2, Query("SELECT * FROM evtest_backup.patient").Rows.Count)
+        Assert.Equal("first", Query("SELECT memo FROM evtest_backup.visitlog").Rows(0)(0))
+    End Sub
+End Class
