@@ -6,6 +6,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 dotnet build "$here/tests/evleDor.Tests.vbproj" -nologo -v q -clp:"ErrorsOnly;NoSummary"
 out=$here/tests/bin/Debug/net48
 export MONO_IOMAP=all LANG=ko_KR.UTF-8 PATH="$here/stubs/bin:$PATH"
+export TASKSCHEDULER_DIR=/tmp/evledor-tests/tasks
 # The runner works in the tests' folder: "c:\" and taskschd.msc lead from there to the stand-ins.
 ln -sfn "$here/stubs/bin" "$out/c:\\"
 ln -sf "$here/stubs/bin/taskschd.msc" "$out/taskschd.msc"
