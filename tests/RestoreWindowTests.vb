@@ -33,6 +33,11 @@ Public Class RestoreWindowTests
         Ui.ClickCell(f.SprDBList, RowOf(f.SprDBList, "DB명칭", "evtest"), 1)
     End Sub
 
+    ''' <summary>Waits for the end of a restore: its message, then the buttons enabled again.</summary>
+    Private Shared Sub Restored(f As frmDumpRestore)
+        Assert.True(Ui.WaitFor(Function() Ui.Shown.Contains("복원이 완료되었습니다.") AndAlso f.cmdCancel.Enabled), "the restore did not end")
+    End Sub
+
     Private Shared Function RowOf(grid As FpSpread, tag As String, value As String) As Integer
         Dim sv = grid.Sheets(0)
         For r = 0 To sv.RowCount - 1
@@ -112,12 +117,33 @@ Public Class RestoreWindowTests
                        Browse(f)
                        f.전체Tbl이동.PerformClick()
                        f.cmdRestore.PerformClick()
-                       Assert.True(Ui.WaitFor(Function() Ui.Shown.Contains("복원이 완료되었습니다.")), "the restore did not end")
+                       Restored(f)
                        Assert.Equal({"OK", "OK"}, Column(f.SprLoglist, "처리사항"))
                        Assert.Equal({"evtest_backup", "evtest_backup"}, Column(f.SprLoglist, "DB명칭"))
                        Assert.Equal(100, f.BarTotal.Value)
                    End Sub)
         Assert.Equal(2, Query("SELECT * FROM evtest_backup.patient").Rows.Count)
         Assert.Equal("first", Query("SELECT memo FROM evtest_backup.visitlog").Rows(0)(0))
+    End Sub
+    ''' <summary>원본이름으로 복원 recreates the original database; 로그테이블 제외 leaves out *log tables; 오류내역보기 shows errors only.</summary>
+    <Fact>
+    Public Sub RestoresUnderTheOriginalNameWithoutLogTables()
+        Backup.Value.ToString()
+        Query("CREATE TABLE IF NOT EXISTS evtest.extra (id INT)")
+        WithWindow(Sub(f)
+                       Browse(f)
+                       f.전체Tbl이동.PerformClick()
+                       f.chknotName.Checked = True
+                       f.ChkLogException.Checked = True
+                       f.cmdRestore.PerformClick()
+                       Restored(f)
+                       Assert.Equal({"evtest"}, Column(f.SprLoglist, "DB명칭"))
+                       f.ChkGubun.Checked = True
+                       Assert.False(f.SprLoglist.Sheets(0).Rows(0).Visible)
+                       f.cmdLog.PerformClick()
+                       Assert.False(f.PnlLog.Visible)
+                   End Sub)
+        Dim tables = Query("SHOW TABLES FROM evtest").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))
+        Assert.Equal({"patient"}, tables)
     End Sub
 End Class

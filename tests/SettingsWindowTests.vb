@@ -37,18 +37,22 @@ Public Class SettingsWindowTests
         Dim bk = Db.Folder("settings")
         WithWindow(Sub(f, tabs)
                        Dim u = tabs(0)
-                       ' A new setting starts with every server database; the user keeps evtest only.
+                       ' A new setting starts with every server database; the user picks two and orders them.
                        Assert.Contains("evtest", Enumerable.Range(0, u.SprSettingNew.Sheets(0).RowCount).Select(Function(r) CStr(u.SprSettingNew.Sheets(0).Cells(r, 0).Value)))
                        u.TsmAllDelete.PerformClick()
                        Dim evtest = Enumerable.Range(0, u.SprDBList.Sheets(0).RowCount).First(Function(r) CStr(u.SprDBList.Sheets(0).Cells(r, 0).Value) = "evtest")
                        Ui.ClickCell(u.SprDBList, evtest, 0, twice:=True)
                        Ui.ClickCell(u.SprDBList, evtest, 0, twice:=True)
+                       Dim clinic = Enumerable.Range(0, u.SprDBList.Sheets(0).RowCount).First(Function(r) CStr(u.SprDBList.Sheets(0).Cells(r, 0).Value) = "cs2002")
+                       Ui.ClickCell(u.SprDBList, clinic, 0, twice:=True)
+                       Ui.ClickCell(u.SprSettingNew, 1, 0)
+                       u.cmdUp.PerformClick()
                        u.TxtPath.Text = bk
                        u.cmbCompress.SelectedIndex = 1
                        f.cmbPacket.SelectedIndex = 2
                        f.CmdSave.PerformClick()
                    End Sub)
-        Assert.Equal({"백업경로|" & bk & "||백업시간|02:00||백업주기|7||백업리스트|evtest||압축옵션|1||사용안함|0"}, Saved().Cast(Of String))
+        Assert.Equal({"백업경로|" & bk & "||백업시간|02:00||백업주기|7||백업리스트|cs2002,evtest||압축옵션|1||사용안함|0"}, Saved().Cast(Of String))
         Assert.Equal("256M", New Global.evleDor.My.MySettings().MaxAllowedPacket)
         Dim task = FindTask("eClick백업1")
         Assert.True(task.Enabled)
