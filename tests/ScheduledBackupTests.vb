@@ -36,5 +36,30 @@ Public Class ScheduledBackupTests
         Assert.Equal("1", log.Rows(0)("hbl_gubun"))
         Assert.Equal("evtest", log.Rows(0)("hbl_dblist"))
         Assert.Equal("", log.Rows(0)("hbl_errormsg"))
+        Assert.Equal(Date.Today, New Global.evleDor.My.MySettings().FirstBackupDate)
+    End Sub
+
+    <Fact>
+    Public Sub CopiesFileDataFoldersIntoCopy()
+        Dim data = Db.Folder("file-data"), bk = Db.Folder("file-copy")
+        File.WriteAllText(Path.Combine(data, "chart.dat"), "x")
+        Db.SaveSettings("백업경로|" & bk & "||백업시간|02:00||백업주기|5||파일데이터경로|" & data & "||백업이름|chart")
+        Query("DELETE FROM cs2002.hosbackuplog")
+        RunScheduled(1)
+        Assert.True(IO.File.Exists(Path.Combine(bk, "1일", "Copy", "chart", "chart.dat")))
+        Assert.StartsWith("백업방식-파일복사", CStr(Query("SELECT hbl_settings FROM cs2002.hosbackuplog").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub OffersTheSettingsWhenThereIsNone()
+        With New Global.evleDor.My.MySettings
+            .SettingList = Nothing
+            .BackupPath1 = ""
+            .Save()
+        End With
+        Ui.ForgetShown()
+        Ui.Answers.Enqueue(DialogResult.No)
+        RunScheduled(1)
+        Assert.Equal({"백업설정이 지정되어 있지 않습니다. " & vbLf & "백업설정을 지정하시겠습니까?"}, Ui.Shown)
     End Sub
 End Class
