@@ -10,7 +10,7 @@ Public Class RuleTests
         Ui.Run(Sub()
                    Dim f As New frmDumpBackup
                    Dim folder = Function(term As String, first As Date) As Integer
-                                    f.GetType().GetField("Myset", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, Settings(first))
+                                    Ui.SetHidden(f, "Myset", Settings(first))
                                     Dim args = New Object() {term, 0, ""}
                                     Ui.CallHidden(f, "DaySunseoCalculate", args)
                                     Return CInt(args(1))
@@ -31,7 +31,7 @@ Public Class RuleTests
                    Dim s = Settings(Date.MinValue)
                    s.SettingList = New Specialized.StringCollection From {
                        "백업경로|/bk||백업주기|10||백업리스트|a,b||파일데이터경로|/d1||백업이름|one||파일데이터경로|/d2||백업이름|two||압축옵션|1||백업중지시간|a|b"}
-                   f.GetType().GetField("Myset", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, s)
+                   Ui.SetHidden(f, "Myset", s)
                    Assert.True(CBool(Ui.CallHidden(f, "BackupSettingRead", 0)))
                    Assert.False(CBool(Ui.CallHidden(f, "BackupSettingRead", 1)))
                    Dim b = Ui.Hidden(f, "BackupSet")

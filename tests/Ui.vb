@@ -51,7 +51,7 @@ Public Module Ui
     Private Sub Answer(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToArray()
             If f.GetType().Name <> "MessageBoxForm" OrElse Not f.Visible Then Continue For
-            Shown.Enqueue(CStr(f.GetType().GetField("msgbox_text", Any).GetValue(f)))
+            Shown.Enqueue(CStr(Hidden(f, "msgbox_text")))
             Dim buttons = f.Controls.OfType(Of Button).ToList(), want As DialogResult = DialogResult.None
             If Not Answers.TryDequeue(want) Then want = DialogResult.Yes
             Dim b = If(buttons.FirstOrDefault(Function(x) x.Text = want.ToString()), buttons.First())
@@ -118,4 +118,9 @@ Public Module Ui
     Public Function Hidden(target As Object, name As String) As Object
         Return target.GetType().GetField(name, Any).GetValue(target)
     End Function
+
+    ''' <summary>Sets a field the program keeps to itself.</summary>
+    Public Sub SetHidden(target As Object, name As String, value As Object)
+        target.GetType().GetField(name, Any).SetValue(target, value)
+    End Sub
 End Module
