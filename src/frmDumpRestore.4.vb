@@ -374,7 +374,10 @@ Partial Public Class frmDumpRestore
 
         Dim SVColl As SheetView = SprBokwonList.Sheets(0)
 
+        ' _fileChecker is refilled from the restore list, so rows deleted from it can be queued again.
+        _fileChecker.Clear()
         For intAA As Integer = 0 To SVColl.RowCount - 1
+            _fileChecker.Add(SVColl.Cells(intAA, SVColl.Columns("DB명칭").Index).Value, SVColl.Cells(intAA, SVColl.Columns("테이블명칭").Index).Value)
             If DB.Contains(SVColl.Cells(intAA, SVColl.Columns("DB명칭").Index).Value) = False Then
                 DB.Add(SVColl.Cells(intAA, SVColl.Columns("DB명칭").Index).Value)
             End If

@@ -90,11 +90,18 @@ Public Class RestoreWindowTests
                        Ui.CallHidden(f.SprBokwonList, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                        Assert.Equal({"patient"}, Column(f.SprBokwonList, "테이블명칭"))
 
-                       Assert.Null(tables.Cells(RowOf(f.SprTableList, "테이블명칭", "visitlog"), 0).Value)
+                       Dim visitlog = RowOf(f.SprTableList, "테이블명칭", "visitlog")
+                       Assert.Null(tables.Cells(visitlog, 0).Value)
+                       ' A deleted table can be queued again, once.
+                       Ui.ClickCell(f.SprTableList, visitlog, 2, twice:=True)
+                       Ui.ClickCell(f.SprTableList, visitlog, 2, twice:=True)
+                       Assert.Equal({"patient", "visitlog"}, Column(f.SprBokwonList, "테이블명칭"))
                        f.전체삭제.PerformClick()
                        Assert.Equal(0, queue.RowCount)
                        Assert.Null(tables.Cells(patient, 0).Value)
                        Assert.Null(f.SprDBList.Sheets(0).Cells(0, 0).Value)
+                       Ui.ClickCell(f.SprTableList, patient, 2, twice:=True)
+                       Assert.Equal({"patient"}, Column(f.SprBokwonList, "테이블명칭"))
 
                        ' 취소 resets the lists; a database folder dropped on the restore list then
                        ' queues each of its backup files once.
