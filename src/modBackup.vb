@@ -154,7 +154,7 @@ Module modbackup
             Dim createFolder As String
             createFolder = Environment.GetFolderPath(Folder) ' DesktopDirectory
             Dim shell As Object
-            shell = Activator.CreateInstance(Type.GetTypeFromProgID("WScript.Shell"))
+            shell = CreateObject("WScript.Shell")
             Dim sc As Object
             sc = shell.CreateShortcut(createFolder & "\" & shortCutFileName)
             sc.Description = ""

@@ -124,11 +124,17 @@ Public Class SettingsWindowTests
                    End Sub)
     End Sub
 
-    ''' <summary>Mono has no COM, so the desktop shortcut is made nowhere and nothing fails.</summary>
+    ''' <summary>바탕화면 바로가기생성 leaves eClick백업.lnk on the desktop, aimed at evleDor.exe with A1.</summary>
     <Fact>
-    Public Sub DesktopShortcutFailsQuietlyWithoutCom()
+    Public Sub CreatesTheDesktopShortcut()
         Db.SaveSettings()
+        ' A Windows desktop always exists; this machine may have none.
+        Dim desktop = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
+        Directory.CreateDirectory(desktop)
+        Dim lnk = Path.Combine(desktop, "eClick백업.lnk")
+        File.Delete(lnk)
         WithWindow(Sub(f, tabs) f.CmdIcon.PerformClick())
-        Assert.Empty(Ui.Shown)
+        Assert.Equal({"Description=", "Hotkey=", "TargetPath=" & Application.StartupPath & "\evleDor.exe",
+                      "WorkingDirectory=" & Application.StartupPath, "Arguments=A1"}, File.ReadAllLines(lnk))
     End Sub
 End Class
