@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Starts the local MariaDB that evleDor uses (127.0.0.1:3106, socket /run/mysqld/mysqld.sock) in its
 # own data folder, unless it already answers, and loads src/schema.sql. The server runs with
-# --skip-grant-tables: the program logs in as root with several fixed passwords.
+# --skip-grant-tables: the program's accounts (settings of src/app.config) have placeholder passwords.
 set -e
 here=$(cd "$(dirname "$0")/.." && pwd)
 data=${EVLEDOR_DB_DIR:-/var/tmp/evledor-db}

@@ -17,9 +17,9 @@ Public Class CsException
                 Try
                     Dim tmp() As String = Environment.GetCommandLineArgs()
                     ' Drop element 0, the executable path, so the new instance receives only the
-                    ' user's arguments.
+                    ' user's arguments, each quoted so one holding a space stays one.
                     tmp = tmp.ToList.GetRange(1, tmp.Count - 1).ToArray
-                    Process.Start($"{Application.StartupPath}/{AppDomain.CurrentDomain.FriendlyName}", String.Join(" ", tmp))
+                    Process.Start($"{Application.StartupPath}/{AppDomain.CurrentDomain.FriendlyName}", String.Join(" ", tmp.Select(Function(a) """" & a & """")))
                 Catch
                 End Try
                 ' True once the file is deleted, even if the restart failed.

@@ -37,7 +37,7 @@ Public Class Threads
             Dim Per As Integer = Int((i + 1) / btsList.Count * 100)
 
             RaiseEvent ThreadProgressing2(index, Per)
-            RaiseEvent ThreadProgressLog(bts.DBName, bts.TblName, strErr, State, "", Format(Date.Now, "yyyy-MM-dd hh:mm:ss"), bts.BackupFile)
+            RaiseEvent ThreadProgressLog(bts.DBName, bts.TblName, strErr, State, "", Format(Date.Now, "yyyy-MM-dd HH:mm:ss"), bts.BackupFile)
         Next
 
         RaiseEvent IsThreadEnded(index)

@@ -21,12 +21,13 @@ Public Class ThreadsList
         Dim t = New Threads(index, btsList)
 
         ' IsAllThreadEnded fires once the ended count equals the number of workers added, so add
-        ' every worker before calling ThreadStart.
+        ' every worker before calling ThreadStart. Workers end on their own threads, so the count
+        ' is raised atomically and each worker compares the count it made.
         AddHandler t.IsThreadEnded, Sub(i As Integer)
-                                        threadEndedCount += 1
+                                        Dim ended = Threading.Interlocked.Increment(threadEndedCount)
                                         RaiseEvent IsThreadEnded(i)
 
-                                        If thList.Count = threadEndedCount Then
+                                        If thList.Count = ended Then
                                             RaiseEvent IsAllThreadEnded()
                                         End If
                                     End Sub

@@ -54,13 +54,14 @@ Public Class UserBackupSetting
         ' whatever they showed before and SetNumber is not updated.
         If HospConnection() = False Then Exit Sub
 
+        ' Task names are 1-based while SettingList indexes are 0-based, so entry 0 belongs to
+        ' "eClick백업1". SetTaskDisabled relies on this number, so it is set before the boxes
+        ' are cleared and loaded.
+        SetNumber = Num + 1
+
         Clear()
         BackupSettingLoad(Num, MySet)
         DBListReadSpr()
-
-        ' Task names are 1-based while SettingList indexes are 0-based, so entry 0 belongs to
-        ' "eClick백업1". SetTaskDisabled relies on this number.
-        SetNumber = Num + 1
     End Sub
     Private Sub Clear()
         TxtPath.Text = ""
@@ -75,6 +76,10 @@ Public Class UserBackupSetting
         If DtiPath.Value = Nothing Then DtiPath.Value = DateTime.Parse(DateTime.Now.ToString("yyyy-MM-dd 02:00"))
         If dtiOperateTime.Value = Nothing Then dtiOperateTime.Value = DateTime.Parse(DateTime.Now.ToString("yyyy-MM-dd 08:00"))
         dtiOperateTime.Enabled = False
+        ' Loading only ever checks these boxes, so they start unchecked for each entry.
+        chkEndTime.Checked = False
+        ChkDateCheck.Checked = False
+        chkUse.Checked = False
 
         SprDBList.Sheets(0).RowCount = 0
         SprSettingNew.Sheets(0).RowCount = 0

@@ -65,6 +65,11 @@ Public Class frmBackup
         Dim DayNum As Integer
         Dim DayChar As String = ""
 
+        ' No folder can be made from an unsaved backup path.
+        If BackPath = "" Then
+            Msg("지정되지 않은 설정값이 있습니다. 확인해주세요.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
         If System.IO.Directory.Exists(BackPath) = False Then
             System.IO.Directory.CreateDirectory(BackPath)
         End If
@@ -137,6 +142,8 @@ Public Class frmBackup
         Catch ex As Exception
             ErrLog2("백업에 오류가 있습니다 Catch", False)
         End Try
+        ' xcopy runs on; only this program's handle to it is released.
+        pProcess.Dispose()
 
         ErrLog2("DataBackup End", False)
 

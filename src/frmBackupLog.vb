@@ -28,13 +28,12 @@ Public Class frmBackupLog
         '출력한다.
         strSQL = String.Format(" {0}SELECT * FROM hosbackuplog{0}WHERE hbl_symd >= '{1}' AND hbl_symd <= '{2}'{0}ORDER BY hbl_symd DESC ", vbCrLf, pSymd, pEymd)
         Data = My_SELECT(myCon, strSQL, setR.DbDir)
-        ' With no rows the grid is left as it was, still showing the previous search.
-        If Data.Rows.Count > 0 Then
-            spdData = SprList.Sheets(0)
+        spdData = SprList.Sheets(0)
 
-            ' Clearing to zero first empties the old cells, so error cells left blank below do not
-            ' keep values from an earlier search.
-            spdData.RowCount = 0
+        ' Clearing to zero first empties the old cells, so a search with no rows shows none and
+        ' error cells left blank below do not keep values from an earlier search.
+        spdData.RowCount = 0
+        If Data.Rows.Count > 0 Then
             spdData.RowCount = Data.Rows.Count
 
             Dim i As Integer = 0

@@ -170,16 +170,19 @@ Public Class frmBackupSetting
         '-- 마지막 설정이름에서 숫자만 추출하여 해당 설정탭, 작업스케줄, 설정리스트 항목을 제거한다.
 
         SelectName = System.Text.RegularExpressions.Regex.Replace(LastName, "\D", "")   ' 제거할 설정명
-        ' The digits of the last tab's name minus one give both its page index and its UserBackup
-        ' slot, e.g. "설정4" gives 3. This relies on tab names staying numbered in order.
+        ' The digits of the last tab's name minus one give its page index, its UserBackup slot and
+        ' its SettingList entry, e.g. "설정4" gives 3. This relies on tab names staying numbered in
+        ' order.
         SelTabNum = CInt(Val(SelectName) - 1)                                           ' (제거전 페이지 기준) 선택된 탭 번호 'SelectName에서 숫자만 '-1' 한거  
-        SelectedTabIndex = TabSetting.SelectedTab.TabIndex                              ' (제거 후페이지 기준) 선택된, 제거할 설정탭 번호
+        SelectedTabIndex = SelTabNum                                                    ' (제거 후페이지 기준) 선택된, 제거할 설정탭 번호
 
         TabSetting.TabPages.RemoveAt(SelTabNum)             ' 해당 설정탭 제거로직
 
         ' The slot is cleared but the array keeps its length, so later loops must skip slots that
         ' are Nothing.
         UserBackup(SelTabNum) = Nothing                     ' 배열에서 해당 설정 제거
+        ' The next added tab takes the removed tab's number and slot again.
+        TabAddCnt -= 1
 
         '-- 리스트에서도 설정 제거
         With Myset
@@ -300,6 +303,8 @@ Public Class frmBackupSetting
     Private Function SaveValueCheck() As Boolean
 
         SaveValueCheck = False
+        ' Without a server connection no tab was loaded, so nothing can be saved.
+        If UserBackup Is Nothing Then Exit Function
 
         For I As Integer = 0 To UserBackup.Length - 1
 
@@ -474,7 +479,7 @@ Public Class frmBackupSetting
     Private Sub CmdIcon_Click(sender As Object, e As EventArgs) Handles CmdIcon.Click
 
         ' 바탕화면에 아이콘 없으면 생성
-        If IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonDesktopDirectory) & "evleDor.lnk") = False Then
+        If IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\eClick백업.lnk") = False Then
 
             '바탕화면 링크생성
             Call CreateShortcut(Application.StartupPath, "evleDor.exe", "eClick백업.lnk", Environment.SpecialFolder.Desktop, "A1")

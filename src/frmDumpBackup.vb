@@ -123,8 +123,8 @@ Public Class frmDumpBackup
                     DumpBackupRun(BackupSet.BackupPath, BackupSet.BackupTerm, Arguments, Me.Visible, ConnectState, BackupSet.BackupCompress)
                     If ConnectState = False Then
                         Call ConClose(myCon)
-                        ' A failed reconnect jumps past the closing code at FINISH.
-                        If HospConnection() = False Then GoTo FINISH2
+                        ' A failed reconnect still closes the connections and the form at FINISH.
+                        If HospConnection() = False Then GoTo FINISH
                         ConnectState = True
                         DumpBackupRun(BackupSet.BackupPath, BackupSet.BackupTerm, Arguments, Me.Visible, ConnectState, BackupSet.BackupCompress)
                     End If
@@ -356,7 +356,7 @@ FINISH2:
         MyTable = Nothing
         MyTable2 = Nothing
         Dim p As New Process
-        Dim weekTitle As String = WeekdayName(Weekday(Date.Now, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.System)
+        Dim weekTitle As String = WeekdayName(Weekday(Date.Now, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.Sunday)
         Dim DateNow As Date = Date.Now 'Date.Now로 통일한다.
         Dim DateDay As String = DateNow.ToString("dd")
         Dim BkIP As String = setR.Server
@@ -466,8 +466,8 @@ FINISH2:
                                     If (tmpUpdateTime = Nothing) OrElse
                                             (tmpUpdateTime.ToString("yyyy-MM-dd HH:mm:ss") <> dumpFileUpdateTime.ToString("yyyy-MM-dd HH:mm:ss")) OrElse
                                             (Trim(BackupSet.BackupDateCheckPass) <> "") Then
-                                        RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, tableName, tableOption), tmpDumpPath)
                                         Try
+                                            RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, tableName, tableOption), tmpDumpPath)
                                             ZipArchiveCompressFile(tmpDumpPath, tableName, dumpFilePath)
                                             If File.Exists(dumpFilePath) Then
                                                 ' The zip's write time is set to the table's update
@@ -596,10 +596,9 @@ FINISH2:
                                             If dateDiff.TotalSeconds <= 1 And dateDiff.TotalSeconds > 0 Then
                                                 ' Pass
                                             Else
-                                                RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, tableName, tableOption), tmpDumpPath)
-
                                                 ''' sql파일 생성후 압축
                                                 Try
+                                                    RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, tableName, tableOption), tmpDumpPath)
                                                     File.SetLastWriteTime(tmpDumpPath, tmpUpdateTime)
                                                 Catch ex As Exception
                                                     If errMessage.Length < 255 Then
@@ -667,8 +666,8 @@ FINISH2:
                                     If (tmpUpdateTime = Nothing) OrElse
                                             (tmpUpdateTime.ToString("yyyy-MM-dd HH:mm:ss") <> dumpFileUpdateTime.ToString("yyyy-MM-dd HH:mm:ss")) OrElse
                                             (Trim(BackupSet.BackupDateCheckPass) <> "") Then
-                                        RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, tableName, tableOption), tmpDumpPath)
                                         Try
+                                            RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, tableName, tableOption), tmpDumpPath)
                                             File.SetLastWriteTime(tmpDumpPath, If(tmpUpdateTime = Nothing, Date.Now, tmpUpdateTime))
                                         Catch ex As Exception
                                             If errMessage.Length < 255 Then
@@ -758,8 +757,8 @@ FINISH2:
                                (Trim(BackupSet.BackupDateCheckPass) <> "") Then
                                 ' Nothing as the table name makes mysqldump dump every table of
                                 ' the database.
-                                RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, Nothing, tableOption), tmpDumpPath)
                                 Try
+                                    RunMysqlDump(BuildDumpArguments(maxAllowedPacket, BkPort, BkIP, itemData, Nothing, tableOption), tmpDumpPath)
                                     Call ZipArchiveCompressFile(tmpDumpPath, itemData, dumpFilePath)
                                     If File.Exists(dumpFilePath) Then
                                         File.SetLastWriteTime(dumpFilePath, tmpUpdateTime)
@@ -854,14 +853,14 @@ FINISH2:
         End Select
     End Function
     ''' <summary>
-    ''' Argument order is packet size, user, password, port, host, engine flags, database, then
-    ''' table. A Nothing table dumps the whole database; an empty one still adds "".
+    ''' Argument order is packet size, user, port, host, engine flags, database, then table. The
+    ''' password is not among them: RunMysqlDump hands it over in MYSQL_PWD. A Nothing table dumps
+    ''' the whole database; an empty one still adds "".
     ''' </summary>
     Private Function BuildDumpArguments(ByVal maxAllowedPacket As String, ByVal port As String, ByVal host As String, ByVal dbName As String, ByVal tableName As String, ByVal tableOption As String) As String
         Dim args As New List(Of String)
         If maxAllowedPacket <> "" Then args.Add(QuoteArgument(maxAllowedPacket))
-        args.Add("-uroot")
-        args.Add("-pYOUR_DB_PASSWORD")
+        args.Add(QuoteArgument("-u" & My.MySettings.Default.HospUser))
         args.Add(QuoteArgument("-P" & port))
         args.Add(QuoteArgument("-h" & host))
         ' Added unquoted because it holds several space-separated flags.
@@ -900,7 +899,8 @@ FINISH2:
     End Function
     ''' <summary>
     ''' Output is copied as raw bytes, so the dump's text encoding is kept. Reading stdout before
-    ''' WaitForExit keeps a full pipe from stalling mysqldump.
+    ''' WaitForExit keeps a full pipe from stalling mysqldump. A failed mysqldump throws with its
+    ''' error output, so the caller records the error and leaves the dump unstamped.
     ''' </summary>
     Private Sub RunMysqlDump(ByVal arguments As String, ByVal outputPath As String)
         Using dumpProcess As New Process
@@ -909,16 +909,20 @@ FINISH2:
                 ' and PATH, since UseShellExecute is False.
                 .FileName = "mysqldump"
                 .Arguments = arguments
+                .EnvironmentVariables("MYSQL_PWD") = My.MySettings.Default.HospDumpPassword
                 .WorkingDirectory = Application.StartupPath
                 .CreateNoWindow = True
                 .UseShellExecute = False
                 .RedirectStandardOutput = True
+                .RedirectStandardError = True
             End With
             ' FileMode.Create truncates a leftover temp file of the same name.
             Using output As New FileStream(outputPath, FileMode.Create, FileAccess.Write)
                 dumpProcess.Start()
+                Dim errorOutput = dumpProcess.StandardError.ReadToEndAsync()
                 dumpProcess.StandardOutput.BaseStream.CopyTo(output)
                 dumpProcess.WaitForExit()
+                If dumpProcess.ExitCode <> 0 Then Throw New IOException("mysqldump " & dumpProcess.ExitCode & ": " & errorOutput.Result.Trim())
             End Using
         End Using
     End Sub

@@ -138,7 +138,7 @@ Partial Public Class frmDumpRestore
                 End If
                 Dim Term = BackupSet(Gnum).BackupTerm
 
-                ' The message only warns. Loading carries on with the empty term.
+                ' The message only warns. Loading carries on with the empty term, which lists no days.
                 If Term = "" Then Msg("백업주기가 지정되었는지 백업설정을 확인해주세요.", MessageBoxButtons.OK, 1, "")
 
                 Dim di As New DirectoryInfo(dir)
@@ -146,7 +146,7 @@ Partial Public Class frmDumpRestore
                     Msg("해당경로로 백업폴더가 없습니다. 백업이 진행되었는지 확인하거나, 백업설정을 확인해주세요.", MessageBoxButtons.OK, 1, "")
                     Exit Sub
                 End If
-                OptBackupdayCheck(dir, Term)
+                OptBackupdayCheck(dir, Val(Term))
             End With
         End If
 
@@ -312,30 +312,39 @@ Partial Public Class frmDumpRestore
             With pro.StartInfo
                 .FileName = "mysql"
                 .WorkingDirectory = Application.StartupPath
-                ' DBName is quoted because it goes onto a command line. --binary-mode=1 lets the
-                ' client read dump content holding NUL bytes and raw binary.
-                .Arguments = "-uroot -pYOUR_DB_PASSWORD -P" & chkPort & " " & QuoteArgument(DBName) & " --binary-mode=1"
+                ' DBName is quoted because it goes onto a command line; the password is not, the
+                ' client reads it from MYSQL_PWD. --binary-mode=1 lets the client read dump content
+                ' holding NUL bytes and raw binary.
+                .Arguments = QuoteArgument("-u" & My.MySettings.Default.HospUser) & " -P" & chkPort & " " & QuoteArgument(DBName) & " --binary-mode=1"
+                .EnvironmentVariables("MYSQL_PWD") = My.MySettings.Default.HospDumpPassword
                 .Verb = "runas"
                 .CreateNoWindow = True
                 .UseShellExecute = False
                 .RedirectStandardInput = True
+                .RedirectStandardError = True
             End With
-            pro.Start()
-            ' The dump is copied as raw bytes to the client's stdin, so no text writer re-encodes
-            ' it.
+            ' The dump is opened before the client starts, so a dump that cannot be opened leaves
+            ' no client waiting on its input. It is copied as raw bytes to the client's stdin, so
+            ' no text writer re-encodes it.
+            Dim errorOutput As Threading.Tasks.Task(Of String)
             Using input As New FileStream(DumpFile, FileMode.Open, FileAccess.Read)
+                pro.Start()
+                errorOutput = pro.StandardError.ReadToEndAsync()
                 input.CopyTo(pro.StandardInput.BaseStream)
             End Using
             ' Closing stdin gives the client end-of-input. Without it the client keeps waiting and
             ' WaitForExit never returns.
             pro.StandardInput.Close()
             pro.WaitForExit()
+            ' A client that fails, on a refused login or SQL it cannot run, is an error with its output.
+            If pro.ExitCode <> 0 Then Throw New IOException("mysql " & pro.ExitCode & ": " & errorOutput.Result.Trim())
             ' The extracted dump is removed only after the client exits. When an exception is
             ' caught it stays in temp.
             IO.File.Delete(DumpFile)
 
         Catch ex As Exception
             ErrorMsg = ex.Message
+            pro.Dispose()
             Return False
         End Try
 

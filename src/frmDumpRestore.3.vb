@@ -94,13 +94,13 @@ Partial Public Class frmDumpRestore
                                 FileSize = GetFileSize(New FileInfo(op_FileName(i)).Length)
                                 FilePath = Path.GetDirectoryName(op_FileName(i))
                                 ModifyDate = File.GetLastWriteTime(op_FileName(i))
-                                ' Tag "1" means the file is named after a table. "2" or "3" means
-                                ' the file carries the folder's (database's) name, by extension.
+                                ' Tag "1" means a table's .dtz, whatever its name. "3" means a .dbz
+                                ' that carries the folder's (database's) name.
                                 If DBName <> TblName Then
                                     tt = "1"
                                 ElseIf DBName = TblName Then
                                     If tt = ".dtz" Then
-                                        tt = "2"
+                                        tt = "1"
                                     ElseIf tt = ".dbz" Then
                                         tt = "3"
                                     End If
@@ -288,9 +288,9 @@ Partial Public Class frmDumpRestore
     End Sub
 
     Private Function ExceptLog(btsList As List(Of BackupThreadSetting)) As List(Of BackupThreadSetting)
-        ' Excludes rows whose database name ends in "log", or whose table name ends in "log" or
-        ' "logs".
-        Return btsList.Where(Function(s) Not s.DBName Like "*log" AndAlso Not s.TblName Like "*log" AndAlso Not s.TblName Like "*logs").ToList
+        ' Excludes rows whose database name ends in "log" (before the "_backup" that restoring
+        ' under a new name adds), or whose table name ends in "log" or "logs".
+        Return btsList.Where(Function(s) Not s.DBName Like If(chknotName.Checked, "*log", "*log_backup") AndAlso Not s.TblName Like "*log" AndAlso Not s.TblName Like "*logs").ToList
     End Function
 
     Private Sub threadCtr_IsThreadEnded(index As Integer) Handles threadCtr.IsThreadEnded
@@ -358,8 +358,7 @@ Partial Public Class frmDumpRestore
             .Cells(rRow, .Columns("테이블명칭").Index).Value = TblName
             .Cells(rRow, .Columns("상태").Index).Value = State
             .Cells(rRow, .Columns("처리사항").Index).Value = Cheori
-            ' "hh" gives a 12-hour hour with no AM/PM marker.
-            .Cells(rRow, .Columns("복원시간").Index).Value = Format(Now, "yyyy-MM-dd hh:mm:ss")
+            .Cells(rRow, .Columns("복원시간").Index).Value = Format(Now, "yyyy-MM-dd HH:mm:ss")
             .Cells(rRow, .Columns("파일크기").Index).Value = FileSize
             .Cells(rRow, .Columns("수정한날짜").Index).Value = ModifyDate
             .Cells(rRow, .Columns("경로").Index).Value = FilePath
@@ -591,9 +590,8 @@ Partial Public Class frmDumpRestore
         With SprBokwonList.Sheets(0)
             For i As Integer = 0 To DirectoryFile.Length - 1
                 Dim attr As FileAttributes = File.GetAttributes(DirectoryFile(i))
-                ' Only the exact attribute sets Directory or Directory|Archive count as folders. A
-                ' directory with other flags, such as Hidden, goes down the file branch.
-                If attr = FileAttributes.Directory Or attr = (FileAttributes.Directory Or FileAttributes.Archive) Then
+                ' Any path with the Directory flag counts as a folder, whatever its other flags.
+                If (attr And FileAttributes.Directory) = FileAttributes.Directory Then
                     Dim BokwonFiles As String() = GetSearchFile(DirectoryFile(i))
                     ' Rows are reserved up front and trimmed to the last filled row afterwards,
                     ' which removes rows left empty by skipped entries.

@@ -96,9 +96,11 @@ Partial Public Class frmDumpRestore
                                              OptDataPath6, OptDataPath7, OptDataPath8, OptDataPath9, OptDataPath10}
         Dim CheckCount As Integer
 
-        If CInt(BackupSet IsNot Nothing) > 0 Then
+        ' A path under a setting's backup path whose option is not checked offers to reset the
+        ' lists and switch to it. Settings without a backup path are passed over.
+        If BackupSet IsNot Nothing Then
             For intAA As Integer = 0 To BackupSet.Length - 1
-                If FilePath.Contains(BackupSet(intAA).BackupPath) AndAlso OptDataPaths(intAA).Checked = False Then
+                If BackupSet(intAA).BackupPath <> "" AndAlso FilePath.Contains(BackupSet(intAA).BackupPath) AndAlso OptDataPaths(intAA).Checked = False Then
                     If Msg("기존과 다른 백업경로의 백업파일들을 선택하였습니다. 기존 리스트를 초기화하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.Yes Then
                         TblListClear()
                         BokwonListClear()
@@ -407,6 +409,8 @@ Partial Public Class frmDumpRestore
                 If DBTbl.Contains(TblSheetView.Cells(intAA, TblSheetView.Columns("DB명칭").Index).Value & "&" & TblSheetView.Cells(intAA, TblSheetView.Columns("테이블명칭").Index).Value) Then
                     TblSheetView.Cells(intAA, TblSheetView.Columns("Check").Index).CellType = ImageCell
                     TblSheetView.Cells(intAA, TblSheetView.Columns("Check").Index).Value = bmp
+                Else
+                    TblSheetView.Cells(intAA, TblSheetView.Columns("Check").Index).Value = Nothing
                 End If
             Else
                 TblSheetView.Cells(intAA, TblSheetView.Columns("Check").Index).Value = Nothing
@@ -609,6 +613,8 @@ Partial Public Class frmDumpRestore
             Dim decIndex As Integer = 0
             If IsBlockedSpread(SprBokwonList, 0) Then
                 SelectionRange = SV.GetSelections
+                ' Blocks are taken top first, whatever order they were picked in.
+                Array.Sort(SelectionRange, Function(a, b) a.Row.CompareTo(b.Row))
                 For intAA As Integer = 0 To SelectionRange.Length - 1
                     For intBB As Integer = 0 To SelectionRange(intAA).RowCount - 1
                         ' Each removal shifts later rows up by one, so decIndex is subtracted from

@@ -184,9 +184,8 @@ Module modbackup
             Next
         Catch ex As Exception
             Return ex.Message
-        Finally
-            SpreadSetCursor = Space(1)
         End Try
+        Return Space(1)
     End Function
     Public Sub SpreadSeek(ByVal Spread As FarPoint.Win.Spread.FpSpread, ByVal Col As Integer, ByVal seekCode As String, Optional ByVal NotSort As Boolean = False, Optional ByVal NotFocus As Boolean = False)
         Dim i As Integer
@@ -363,7 +362,7 @@ Module modbackup
     End Function
     Public Function HospConnection() As Boolean
         ' On failure the user sees two messages, one from myConnection and one here.
-        If Not myConnection(myCon, setR.Server, setR.Port, "root", "<DB_PASSWORD>") Then
+        If Not myConnection(myCon, setR.Server, setR.Port, My.MySettings.Default.HospUser, My.MySettings.Default.HospPassword) Then
             ConClose(myCon)
             MsgBox("병원 서버 데이터베이스 연결에 실패하였습니다.")
             Return False
@@ -376,8 +375,8 @@ Module modbackup
         Try
             svinfo = "SERVER=" & My.MySettings.Default.UpdateServer & ";"
             svinfo = svinfo & "PORT=" & My.MySettings.Default.UpdateServerPort & ";"
-            svinfo = svinfo & "UID=root;"
-            svinfo = svinfo & "PWD=<SERVER_DB_PASSWORD>;"
+            svinfo = svinfo & "UID=" & My.MySettings.Default.UpdateServerUser & ";"
+            svinfo = svinfo & "PWD=" & My.MySettings.Default.UpdateServerPassword & ";"
             svinfo = svinfo & "DATABASE=CPM;"
             svinfo = svinfo & "ALLOW USER VARIABLES=TRUE;"
             Con_Server.ConnectionString = svinfo
@@ -554,13 +553,13 @@ Module modbackup
     Dim t As Integer
     Public Sub DoEvents(ByVal EndLoopCount As Integer)
         ' Pending user input pumps messages at once; otherwise they are pumped every EndLoopCount
-        ' calls. The counter t is shared by all callers.
+        ' calls. The counter t is shared by all callers, so a smaller count pumps once t reaches it.
         If GetInputState() Then
             Application.DoEvents()
             Exit Sub
         End If
         t = t + 1
-        If EndLoopCount = t Then
+        If t >= EndLoopCount Then
             Application.DoEvents()
             t = 0
         End If

@@ -52,6 +52,21 @@ Public Class LegacyTests
                                           File.Exists(Path.Combine(bk, Day, "capture", "x-ray.jpg"))))
     End Sub
 
+    ''' <summary>백업 before a backup path is saved says a setting is missing.</summary>
+    <Fact>
+    Public Sub FileBackupWithoutAPathSaysASettingIsMissing()
+        PrepareFileBackup("no-path")
+        IniFile_Write(Application.StartupPath & "\suclient.ini", "백업설정", "03", "")
+        Ui.ForgetShown()
+        Ui.Run(Sub()
+                   Dim f As New frmBackup
+                   f.Show()
+                   f.btnBackup.PerformClick()
+                   f.Hide()
+               End Sub)
+        Assert.Contains("지정되지 않은 설정값이 있습니다. 확인해주세요.", Ui.Shown)
+    End Sub
+
     <Fact>
     Public Sub HeadlessFileBackupCopiesAndEnds()
         Dim bk = PrepareFileBackup("headless")

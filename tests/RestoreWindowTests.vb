@@ -11,9 +11,9 @@ Public Class RestoreWindowTests
                                                            End Function)
 
     ''' <summary>Opens the restore window on setting 1, lets the test act on it, then closes it.</summary>
-    Private Shared Sub WithWindow(act As Action(Of frmDumpRestore))
+    Private Shared Sub WithWindow(act As Action(Of frmDumpRestore), ParamArray settings As String())
         Dim bk = Backup.Value
-        Db.SaveSettings("백업경로|" & bk & "||백업시간|02:00||백업주기|5||백업리스트|evtest")
+        Db.SaveSettings(If(settings.Length > 0, settings, {"백업경로|" & bk & "||백업시간|02:00||백업주기|5||백업리스트|evtest"}))
         Ui.ForgetShown()
         Ui.Run(Sub()
                    Dim f As New frmDumpRestore
@@ -113,7 +113,37 @@ Public Class RestoreWindowTests
                        Ui.CallHidden(f.SprBokwonList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
                        Ui.CallHidden(f.SprBokwonList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
                        Assert.Equal({"patient", "visitlog"}, Column(f.SprBokwonList, "테이블명칭").OrderBy(Function(t) t))
+
+                       ' Blocks picked bottom first are deleted all the same.
+                       Dim blocks = CType(Ui.Hidden(queue, "Selections"), List(Of FarPoint.Win.Spread.Model.CellRange))
+                       blocks.Add(New FarPoint.Win.Spread.Model.CellRange(1, -1, 1, -1))
+                       blocks.Add(New FarPoint.Win.Spread.Model.CellRange(0, -1, 1, -1))
+                       f.선택한줄삭제.PerformClick()
+                       Assert.Equal(0, queue.RowCount)
                    End Sub)
+    End Sub
+
+    ''' <summary>A folder dropped from another setting's backup path offers to switch to that path and its day.</summary>
+    <Fact>
+    Public Sub DroppingAFolderOfAnotherBackupPathSwitchesToIt()
+        WithWindow(Sub(f)
+                       Dim data As New DataObject(DataFormats.FileDrop, New String() {Backup.Value & "\1일\Dump\evtest"})
+                       Ui.CallHidden(f.SprBokwonList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                       Assert.Contains("기존과 다른 백업경로의 백업파일들을 선택하였습니다. 기존 리스트를 초기화하시겠습니까?", Ui.Shown)
+                       Assert.True(f.OptDataPath2.Checked)
+                       Assert.True(f.OptBackupDay1.Checked)
+                       Assert.Equal({"patient", "visitlog"}, Column(f.SprBokwonList, "테이블명칭").OrderBy(Function(t) t))
+                   End Sub, "백업경로|" & Db.Folder("other-path") & "||백업주기|5", "백업경로|" & Backup.Value & "||백업주기|5")
+    End Sub
+
+    ''' <summary>A setting with an empty backup cycle warns and lists no days.</summary>
+    <Fact>
+    Public Sub ASettingWithAnEmptyCycleListsNoDays()
+        WithWindow(Sub(f)
+                       f.OptDataPath1.PerformClick()
+                       Assert.Contains("백업주기가 지정되었는지 백업설정을 확인해주세요.", Ui.Shown)
+                       Assert.False(f.OptBackupDay1.Visible)
+                   End Sub, "백업경로|" & Backup.Value & "||백업시간|02:00||백업주기|")
     End Sub
 
     <Fact>
@@ -152,5 +182,23 @@ Public Class RestoreWindowTests
                    End Sub)
         Dim tables = Query("SHOW TABLES FROM evtest").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))
         Assert.Equal({"patient"}, tables)
+    End Sub
+
+    ''' <summary>A dump that the mysql client refuses is logged as an error, not as restored.</summary>
+    <Fact>
+    Public Sub ADumpTheClientRefusesIsLoggedAsAnError()
+        Dim broken = Path.Combine(Db.Folder("broken-dump"), "evtest")
+        Directory.CreateDirectory(broken)
+        Using zip = Compression.ZipFile.Open(Path.Combine(broken, "broken.dtz"), Compression.ZipArchiveMode.Create),
+              w As New StreamWriter(zip.CreateEntry("broken.sql").Open())
+            w.Write("this is not sql;")
+        End Using
+        WithWindow(Sub(f)
+                       Dim data As New DataObject(DataFormats.FileDrop, New String() {Path.Combine(broken, "broken.dtz")})
+                       Ui.CallHidden(f.SprBokwonList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                       f.cmdRestore.PerformClick()
+                       Restored(f)
+                       Assert.Equal({"오류"}, Column(f.SprLoglist, "처리사항"))
+                   End Sub)
     End Sub
 End Class

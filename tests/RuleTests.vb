@@ -64,15 +64,43 @@ Public Class RuleTests
         Assert.Equal(3, args)
     End Sub
 
-    ''' <summary>mysqldump's arguments are quoted only where a space, tab or quote needs it.</summary>
+    ''' <summary>mysqldump's arguments are quoted only where a space, tab or quote needs it, and hold no password.</summary>
     <Fact>
     Public Sub DumpArgumentsAreQuotedByWindowsRules()
         Ui.Run(Sub()
                    Dim f As New frmDumpBackup
-                   Assert.Equal("--max_allowed_packet=512M -uroot -pYOUR_DB_PASSWORD -P3106 -h127.0.0.1 --quick ""my db"" ""a\""b""",
+                   Assert.Equal("--max_allowed_packet=512M -uroot -P3106 -h127.0.0.1 --quick ""my db"" ""a\""b""",
                                 Ui.CallHidden(f, "BuildDumpArguments", "--max_allowed_packet=512M", "3106", "127.0.0.1", "my db", "a""b", "--quick"))
-                   Assert.Equal("-uroot -pYOUR_DB_PASSWORD -P3106 -h127.0.0.1 clinic ""C:\x y\\""",
+                   Assert.Equal("-uroot -P3106 -h127.0.0.1 clinic ""C:\x y\\""",
                                 Ui.CallHidden(f, "BuildDumpArguments", "", "3106", "127.0.0.1", "clinic", "C:\x y\", ""))
+                   f.Dispose()
+               End Sub)
+    End Sub
+
+    ''' <summary>A mysqldump that fails, here on a database that is gone, is an error with its message, not an empty dump.</summary>
+    <Fact>
+    Public Sub AFailedDumpIsAnError()
+        Dim target = Path.Combine(Db.Folder("failed-dump"), "gone.sql")
+        Ui.Run(Sub()
+                   Dim f As New frmDumpBackup
+                   Dim args = Ui.CallHidden(f, "BuildDumpArguments", "", "3106", "127.0.0.1", "gone", Nothing, "")
+                   Dim err = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Ui.CallHidden(f, "RunMysqlDump", args, target))
+                   Assert.Contains("Unknown database", err.InnerException.Message)
+                   f.Dispose()
+               End Sub)
+    End Sub
+
+    ''' <summary>로그테이블 제외 leaves out databases named *log under the _backup name too, and tables named *log or *logs.</summary>
+    <Fact>
+    Public Sub LogExceptionLeavesOutLogDatabasesAndTables()
+        Ui.Run(Sub()
+                   Dim f As New frmDumpRestore
+                   Dim rows As New List(Of BackupThreadSetting) From {
+                       New BackupThreadSetting With {.DBName = "clinlog_backup", .TblName = "patient"},
+                       New BackupThreadSetting With {.DBName = "clinic_backup", .TblName = "accesslogs"},
+                       New BackupThreadSetting With {.DBName = "clinic_backup", .TblName = "patient"}}
+                   Dim kept = CType(Ui.CallHidden(f, "ExceptLog", rows), List(Of BackupThreadSetting))
+                   Assert.Equal({"clinic_backup&patient"}, kept.Select(Function(b) b.DBName & "&" & b.TblName))
                    f.Dispose()
                End Sub)
     End Sub

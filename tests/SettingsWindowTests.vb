@@ -82,10 +82,17 @@ Public Class SettingsWindowTests
                            f.cmdSetDel.PerformClick()
                        Next
                        Assert.Equal(2, f.TabSetting.TabCount)
+                       ' A tab added after removals takes the next number again.
+                       f.cmdSetAdd.PerformClick()
+                       Assert.Equal("설정3", f.TabSetting.TabPages(2).Text)
+                       f.cmdSetDel.PerformClick()
+                       ' The last setting is removed whichever tab is selected.
+                       f.TabSetting.SelectedIndex = 0
                        f.cmdSetDel.PerformClick()
                    End Sub)
         Assert.Null(FindTask("eClick백업2"))
         Assert.Equal(1, Saved().Count)
+        Assert.StartsWith("백업경로|/a||", Saved()(0))
     End Sub
 
     <Fact>
@@ -120,8 +127,27 @@ Public Class SettingsWindowTests
                        log.dtpSymd.Value = New Date(1999, 12, 31)
                        log.btnSearch.PerformClick()
                        Assert.Equal(2, sv.RowCount)
+                       log.dtpSymd.Value = New Date(1990, 1, 1) : log.dtpEymd.Value = New Date(1990, 1, 2)
+                       log.btnSearch.PerformClick()
+                       Assert.Equal(0, sv.RowCount)
                        log.Close()
                    End Sub)
+    End Sub
+
+    ''' <summary>Without the clinic server no tab is loaded, and 저장 says a setting is missing.</summary>
+    <Fact>
+    Public Sub SavingWithoutTheServerSaysASettingIsMissing()
+        Dim ini = Application.StartupPath & "\SuClient.ini"
+        IniFile_Write(ini, "0002", "106", "3107")
+        Try
+            WithWindow(Sub(f, tabs)
+                           Assert.Null(tabs)
+                           f.CmdSave.PerformClick()
+                       End Sub)
+        Finally
+            IniFile_Write(ini, "0002", "106", "3106")
+        End Try
+        Assert.Contains("지정되지 않은 설정값이 있습니다. 확인해주세요.", Ui.Shown)
     End Sub
 
     ''' <summary>바탕화면 바로가기생성 leaves eClick백업.lnk on the desktop, aimed at evleDor.exe with A1.</summary>

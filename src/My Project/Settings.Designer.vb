@@ -181,5 +181,45 @@ Namespace My
                 Return CType(Me("UpdateServerPort"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("root")>
+        Public ReadOnly Property UpdateServerUser() As String
+            Get
+                Return CType(Me("UpdateServerUser"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property UpdateServerPassword() As String
+            Get
+                Return CType(Me("UpdateServerPassword"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("root")>
+        Public ReadOnly Property HospUser() As String
+            Get
+                Return CType(Me("HospUser"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property HospPassword() As String
+            Get
+                Return CType(Me("HospPassword"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property HospDumpPassword() As String
+            Get
+                Return CType(Me("HospDumpPassword"), String)
+            End Get
+        End Property
     End Class
 End Namespace
