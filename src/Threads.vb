@@ -13,15 +13,15 @@ Public Class Threads
         Me.btsList = btsList
     End Sub
     Public Sub Start()
-        thread = New Threading.Thread(AddressOf DoSomething)
+        thread = New Threading.Thread(AddressOf RestoreTables)
         thread.Start()
     End Sub
 
     ''' <summary>
-    ''' Dumps the assigned tables in list order. With an empty list, IsThreadEnded is raised at
+    ''' Restores the assigned tables in list order. With an empty list, IsThreadEnded is raised at
     ''' once.
     ''' </summary>
-    Private Sub DoSomething()
+    Private Sub RestoreTables()
         For i = 0 To btsList.Count - 1
             Dim bts = btsList(i)
             Dim strErr As String = ""

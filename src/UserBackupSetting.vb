@@ -91,7 +91,7 @@ Public Class UserBackupSetting
     End Sub
     Private Sub DBListReadSpr()
         Dim Qry As String
-        Dim batabaseName As String
+        Dim databaseName As String
 
         ' System schemas are excluded, and so is any schema whose name contains a literal
         ' underscore.
@@ -107,9 +107,9 @@ Public Class UserBackupSetting
                 .ClearRange(0, 0, .RowCount, .ColumnCount, True)
                 .RowCount = DTm.Rows.Count
                 For Rw As Integer = 0 To DTm.Rows.Count - 1
-                    batabaseName = DTm.Rows(Rw)("SCHEMA_NAME")
+                    databaseName = DTm.Rows(Rw)("SCHEMA_NAME")
 
-                    .Cells(Rw, .Columns("DB리스트").Index).Value = batabaseName
+                    .Cells(Rw, .Columns("DB리스트").Index).Value = databaseName
                 Next
             End With
 
@@ -122,9 +122,9 @@ Public Class UserBackupSetting
                 .ClearRange(0, 0, .RowCount, .ColumnCount, True)
                 .RowCount = DTm.Rows.Count
                 For Rw As Integer = 0 To DTm.Rows.Count - 1
-                    batabaseName = DTm.Rows(Rw)("SCHEMA_NAME")
+                    databaseName = DTm.Rows(Rw)("SCHEMA_NAME")
 
-                    .Cells(Rw, .Columns("DB리스트").Index).Value = batabaseName
+                    .Cells(Rw, .Columns("DB리스트").Index).Value = databaseName
                 Next
             End With
         End If

@@ -72,7 +72,7 @@ Public Class frmBackupLog
         BackupLogList()
     End Sub
 
-    Private Sub CmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
+    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 End Class

@@ -33,7 +33,7 @@ Public Class frmDumpBackup
         Dim MaxAllowedPacket As String
     End Structure
 
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDumpBackup_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim objWMIService As ManagementObjectSearcher
         Dim colItems As ManagementObjectCollection
         Dim objItem As ManagementObject
@@ -362,10 +362,10 @@ FINISH2:
         Dim BkIP As String = setR.Server
         Dim BkPort As String = setR.Port
 
-        Dim BkEndTime1 As String = ""
-        Dim BkEndTime2 As String = ""
+        Dim BkEndTime As String = ""
+        Dim BkStartTime As String = ""
         Dim ErrMsg As String = ""
-        Dim englishDayOfWeek As String = ""
+        Dim dumpExtension As String = ""
         Dim SendGbn As String = ""
         Dim settingBackupPath As String = ""
         Dim resultBackupPath As String = ""
@@ -400,15 +400,15 @@ FINISH2:
         End If
         ' Collapses the double separator when BackupPath ends with "\".
         resultBackupPath = Replace(resultBackupPath, "\\", "\")
-        BkEndTime2 = ServerDateNow()
-        ' The first call inserts the log row. BkEndTime2 must be passed unchanged to every later
+        BkStartTime = ServerDateNow()
+        ' The first call inserts the log row. BkStartTime must be passed unchanged to every later
         ' call, because the UPDATE finds the row by this start time.
-        Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkEndTime2, BkEndTime1, True, resultBackupPath, ErrMsg, "", "")
+        Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkStartTime, BkEndTime, True, resultBackupPath, ErrMsg, "", "")
         Try
             If BackupCompress = Nothing OrElse Trim(BackupCompress) = "" Or Trim(BackupCompress) = "0" Then
                 If ListDB.Count > 0 Then
                     ''' Dump압축 및 파일개별압축
-                    englishDayOfWeek = "dtz"
+                    dumpExtension = "dtz"
                     ' One temp folder per setting number, so different settings do not share temp
                     ' files.
                     Dim diDumpTemp As DirectoryInfo = New DirectoryInfo(Application.StartupPath & "\temp\temp_dump" & PathGubun)
@@ -444,14 +444,14 @@ FINISH2:
                                 Dim tableName As String = Trim(rw("table_name") & "")
                                 If tableName <> "" Then
                                     Dim tmpDumpPath As String = diDumpTemp.FullName & "\" & tableName & ".sql"
-                                    Dim dumpFilePath As String = backupCopyDir.FullName & "\" & tableName & "." & englishDayOfWeek
+                                    Dim dumpFilePath As String = backupCopyDir.FullName & "\" & tableName & "." & dumpExtension
                                     Dim tblEngin As String = If(IsDBNull(rw("engine")), "", rw("engine").ToString.Trim)
                                     Dim tableOption As String = GetTableEngineOption(tblEngin)
                                     Dim tmpUpdateTime As Date = Nothing
                                     If Not IsDBNull(rw("update_time")) Then tmpUpdateTime = CDate(rw("update_time"))
 
                                     lblTblName.Text = itemData & "_" & tableName
-                                    lblFilePath.Text = resultBackupPath & "\Dump\" & tableName & "." & englishDayOfWeek
+                                    lblFilePath.Text = resultBackupPath & "\Dump\" & tableName & "." & dumpExtension
                                     Dim dumpFileUpdateTime As Date
                                     dumpFileUpdateTime = File.GetLastWriteTime(dumpFilePath)
                                     If tmpUpdateTime = Nothing AndAlso tblEngin.ToUpper = "INNODB" Then 'information_schema.tables에 반영안되는 경우가 있음.
@@ -521,7 +521,7 @@ FINISH2:
                         ' that is after 3, 6 and 7.
                         If ((CompleteDbCnt Mod 3) = 0) Or (CompleteDbCnt = ListDB.Count) Then
                             ' The Boolean flag reaches BackuplogRegist as "True" or "False".
-                            Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkEndTime2, BkEndTime1, False, resultBackupPath, errMessage, CompleteCompareDB, CompleteBeforeFlag)
+                            Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkStartTime, BkEndTime, False, resultBackupPath, errMessage, CompleteCompareDB, CompleteBeforeFlag)
                         End If
                         MyTable.Dispose()
                     Next
@@ -530,7 +530,7 @@ FINISH2:
             ElseIf Trim(BackupCompress) = "1" Then
                 If ListDB.Count > 0 Then
                     ''' DB 개별 테이블별로 Dump백업후 DB전체 압축
-                    englishDayOfWeek = "ddz"
+                    dumpExtension = "ddz"
                     Dim diDumpTemp As DirectoryInfo = New DirectoryInfo(Application.StartupPath & "\temp\temp_dump" & PathGubun)
                     Call tmpDumpFolderCheck(diDumpTemp)
                     For Each itemData In ListDB
@@ -538,10 +538,10 @@ FINISH2:
                         If diDump.Exists = False Then
                             diDump.Create()
                         End If
-                        Dim compressZipPath As String = resultBackupPath & "\Dump\" & itemData & "\" & itemData & "." & englishDayOfWeek 'dte
+                        Dim compressZipPath As String = resultBackupPath & "\Dump\" & itemData & "\" & itemData & "." & dumpExtension 'dte
                         ' The entry-by-entry refresh runs only when this database's archive
                         ' already exists. Otherwise the Else branch dumps into the temp folder.
-                        If File.Exists(resultBackupPath & "\Dump\" & itemData & "\" & itemData & "." & englishDayOfWeek) Then
+                        If File.Exists(resultBackupPath & "\Dump\" & itemData & "\" & itemData & "." & dumpExtension) Then
                             Dim tmpDump1 As DirectoryInfo = New DirectoryInfo(diDumpTemp.FullName & "\" & itemData)
                             Call tmpDumpFolderCheck(tmpDump1)
                             StrSQL = " SELECT table_schema, table_name, engine, update_time FROM information_schema.TABLES "
@@ -558,7 +558,7 @@ FINISH2:
                                         ''' 백업실패 안하게 하기위해 임시로 덤프를 받기 위한 백업경로
                                         Dim tmpDumpPath As String = diDumpTemp.FullName & "\" & itemData & "\" & tableName & ".sql"
                                         ''' 백업경로 dte파일
-                                        Dim dumpFilePath As String = diDump.FullName & "\" & tableName & "." & englishDayOfWeek
+                                        Dim dumpFilePath As String = diDump.FullName & "\" & tableName & "." & dumpExtension
                                         Dim tableTime As Date = Nothing
                                         Dim tblEngin As String = Trim(rw("engine") & "")
                                         Dim tableOption As String = GetTableEngineOption(tblEngin)
@@ -585,7 +585,7 @@ FINISH2:
                                         End Using
                                         cnt += 1
                                         lblTblName.Text = itemData & "_" & tableName
-                                        lblFilePath.Text = resultBackupPath & "\Dump\" & tableName & "." & englishDayOfWeek
+                                        lblFilePath.Text = resultBackupPath & "\Dump\" & tableName & "." & dumpExtension
                                         lblProgress.Text = "(" & cnt & "/" & MyTable.Rows.Count & ") "
                                         If (tmpUpdateTime <> tmpUpdateTime2) Then
                                             Dim dateDiff As TimeSpan = tmpUpdateTime - tmpUpdateTime2
@@ -626,7 +626,7 @@ FINISH2:
                                     End If
                                 Next
                                 Try
-                                    Call ZipArchiveComressDBFile(tmpDump1.FullName, itemData, diDump.FullName, englishDayOfWeek)
+                                    Call ZipArchiveComressDBFile(tmpDump1.FullName, itemData, diDump.FullName, dumpExtension)
                                 Catch ex As Exception
                                     errMessage = ex.Message
                                 End Try
@@ -650,14 +650,14 @@ FINISH2:
                                     cnt += 1
                                     Dim tableName As String = rw("table_name")
                                     Dim tmpDumpPath As String = diDumpTemp.FullName & "\" & itemData & "\" & tableName & ".sql"
-                                    Dim dumpFilePath As String = diDump.FullName & "\" & tableName & "." & englishDayOfWeek
+                                    Dim dumpFilePath As String = diDump.FullName & "\" & tableName & "." & dumpExtension
 
                                     Dim tblEngin As String = Trim(rw("engine"))
                                     Dim tableOption As String = GetTableEngineOption(tblEngin)
                                     Dim tmpUpdateTime As Date = Nothing
                                     If Not IsDBNull(rw("update_time")) Then tmpUpdateTime = CDate(rw("update_time"))
                                     lblTblName.Text = itemData & "_" & tableName
-                                    lblFilePath.Text = resultBackupPath & "\Dump\" & tableName & "." & englishDayOfWeek
+                                    lblFilePath.Text = resultBackupPath & "\Dump\" & tableName & "." & dumpExtension
                                     Dim dumpFileUpdateTime As Date
                                     dumpFileUpdateTime = File.GetLastWriteTime(dumpFilePath)
                                     If tmpUpdateTime = Nothing AndAlso tblEngin.ToUpper = "INNODB" Then 'information_schema.tables에 반영안되는 경우가 있음.
@@ -683,7 +683,7 @@ FINISH2:
                                     Call DoEvents(50)
                                 Next
                                 Try
-                                    Call ZipArchiveComressDBFile(tmpDump1.FullName, itemData, diDump.FullName, englishDayOfWeek)
+                                    Call ZipArchiveComressDBFile(tmpDump1.FullName, itemData, diDump.FullName, dumpExtension)
                                 Catch ex As Exception
                                     If errMessage.Length < 255 Then
                                         If errMessage = "" Then
@@ -706,7 +706,7 @@ FINISH2:
                         End If
                         CompleteDbCnt += 1
                         If ((CompleteDbCnt Mod 3) = 0) Or (CompleteDbCnt = ListDB.Count) Then
-                            Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkEndTime2, BkEndTime1, False, resultBackupPath, errMessage, CompleteCompareDB)
+                            Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkStartTime, BkEndTime, False, resultBackupPath, errMessage, CompleteCompareDB)
                         End If
                     Next
                     Bar.Value = 100
@@ -716,7 +716,7 @@ FINISH2:
                 lblProgress.Text = ""
                 If ListDB.Count > 0 Then
                     ''' DB 전체 Dump백업후 압축
-                    englishDayOfWeek = "dbz"
+                    dumpExtension = "dbz"
                     Dim diDumpTemp As DirectoryInfo = New DirectoryInfo(Application.StartupPath & "\temp\temp_dump" & PathGubun)
                     Call tmpDumpFolderCheck(diDumpTemp)
                     For Each itemData In ListDB
@@ -738,7 +738,7 @@ FINISH2:
                             Dim tmpDumpPath As String = diDumpTemp.FullName & "\" & itemData & ".sql"
                             ' The archive sits beside the database folder as <path>\Dump\<db>.dbz.
                             ' tmpDump2 is never created and only supplies the path.
-                            Dim dumpFilePath As String = tmpDump2.FullName & "." & englishDayOfWeek
+                            Dim dumpFilePath As String = tmpDump2.FullName & "." & dumpExtension
                             Dim tblEngin As String = Trim(rw("engine"))
                             Dim tableOption As String = GetTableEngineOption(tblEngin)
                             Dim tmpUpdateTime As Date = Date.MinValue
@@ -749,7 +749,7 @@ FINISH2:
                             If tmpUpdateTime = Nothing Then tmpUpdateTime = Date.Now
 
                             lblTblName.Text = itemData
-                            lblFilePath.Text = resultBackupPath & "\Dump\" & itemData & "." & englishDayOfWeek
+                            lblFilePath.Text = resultBackupPath & "\Dump\" & itemData & "." & dumpExtension
                             Dim dumpFileUpdateTime As Date
                             dumpFileUpdateTime = File.GetLastWriteTime(dumpFilePath)
                             If (tmpUpdateTime = Nothing) OrElse
@@ -789,7 +789,7 @@ FINISH2:
                         End If
                         CompleteDbCnt += 1
                         If ((CompleteDbCnt Mod 3) = 0) Or (CompleteDbCnt = ListDB.Count) Then
-                            Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkEndTime2, BkEndTime1, False, resultBackupPath, errMessage, CompleteCompareDB)
+                            Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkStartTime, BkEndTime, False, resultBackupPath, errMessage, CompleteCompareDB)
                         End If
                     Next
                     Bar.Value = 100
@@ -816,7 +816,7 @@ FINISH2:
             Call FolderWriteTimeTextFile(resultBackupPath)
             txtInfo.Text = "백업이 완료되었습니다."
         Catch ex As Exception
-            ' A closed connection sets ConnectState to False, and Form1_Load then reconnects and
+            ' A closed connection sets ConnectState to False, and frmDumpBackup_Load then reconnects and
             ' runs the whole job once more. Other errors keep the list of finished databases in
             ' the message.
             If myCon.State = ConnectionState.Closed Then
@@ -832,8 +832,8 @@ FINISH2:
         End Try
 
         ' Final update with the end time. Any collected error text marks the run -1.
-        BkEndTime1 = ServerDateNow()
-        Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkEndTime2, BkEndTime1, False, resultBackupPath, errMessage, CompleteCompareDB, CompleteBeforeFlag, elapsedTime)
+        BkEndTime = ServerDateNow()
+        Call BackuplogRegist(ListDB, BackupPath, PathGubun, BkStartTime, BkEndTime, False, resultBackupPath, errMessage, CompleteCompareDB, CompleteBeforeFlag, elapsedTime)
         If MyTable Is Nothing = False Then
             MyTable.Dispose()
             MyTable = Nothing

@@ -97,7 +97,7 @@ Public Class frmDumpBackupSetting
     ''' Validates input, asks for confirmation, writes the settings, then registers the tasks from
     ''' the freshly saved values. The prompt is chosen from BackupPath1 as it was before this save.
     ''' </summary>
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles CmdSave.Click
+    Private Sub CmdSave_Click(sender As Object, e As EventArgs) Handles CmdSave.Click
         If FrameworkCheck() = False Then
             Call Msg(".NET Framework 버전이 낮아 신규백업방식이 호환되지 않습니다. .NET Framework 버전을 4.5 버전 이상으로 업데이트 해주세요.", MessageBoxButtons.OK, 1, "")
             Exit Sub
@@ -347,11 +347,11 @@ Public Class frmDumpBackupSetting
     ''' <summary>
     ''' Reloads the last saved values, discarding unsaved edits.
     ''' </summary>
-    Private Sub BtnCancel_Click(sender As Object, e As EventArgs) Handles CmdCancel.Click
+    Private Sub CmdCancel_Click(sender As Object, e As EventArgs) Handles CmdCancel.Click
         Call BackupSettingsRead()
     End Sub
 
-    Private Sub BtnBackup_Click(sender As Object, e As EventArgs) Handles CmdBackup.Click
+    Private Sub CmdBackup_Click(sender As Object, e As EventArgs) Handles CmdBackup.Click
         ' Connects only when no connection exists yet. The check uses the saved BackupPath1, not
         ' the text box, so unsaved edits do not count.
         If myCon IsNot Nothing OrElse HospConnection() = True Then
@@ -365,7 +365,7 @@ Public Class frmDumpBackupSetting
         End If
     End Sub
 
-    Private Sub BtnScheduler_Click(sender As Object, e As EventArgs) Handles CmdScheduler.Click
+    Private Sub CmdScheduler_Click(sender As Object, e As EventArgs) Handles CmdScheduler.Click
         Call System.Diagnostics.Process.Start("taskschd.msc")
     End Sub
     ''' <summary>
@@ -419,7 +419,7 @@ Public Class frmDumpBackupSetting
         Call DialogPathRead(TxtFilecopy)
     End Sub
 
-    Private Sub btnEnd_Click(sender As Object, e As EventArgs) Handles CmdExit.Click
+    Private Sub CmdExit_Click(sender As Object, e As EventArgs) Handles CmdExit.Click
         Me.Close()
     End Sub
 

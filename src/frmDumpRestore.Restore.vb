@@ -196,7 +196,7 @@ Partial Public Class frmDumpRestore
             Return
         End If
 
-        Dim DBName As String = "", TempName As String = "", Thoriginal As String = "dtz"
+        Dim DBName As String = "", TempName As String = "", CompressGubun As String = "dtz"
         With SprBokwonList.Sheets(0)
             If .RowCount = 0 Then
                 Msg("복원할 데이터가 선택되지 않았습니다. 확인해주세요.", MessageBoxButtons.OK, 1, "")
@@ -244,9 +244,9 @@ Partial Public Class frmDumpRestore
                 ' The extension for the whole run comes from the first row's tag only, so every
                 ' row is restored with the same file type. Tags "1", "2" and "3" map to .dtz, .ddz
                 ' and .dbz, matching the codes set when rows are added.
-                Thoriginal = Me.SprBokwonList.Sheets(0).Rows(0).Tag
+                CompressGubun = Me.SprBokwonList.Sheets(0).Rows(0).Tag
                 Dim ZipStr As String = "dtz"
-                Select Case Thoriginal
+                Select Case CompressGubun
                     Case "1"
                         ZipStr = ".dtz"
                     Case "2"
@@ -462,19 +462,19 @@ Partial Public Class frmDumpRestore
             ModifyDate As String = .Cells(e.Row, .Columns("수정한날짜").Index).Value,
             FilePath As String = .Cells(e.Row, .Columns("경로").Index).Value,
             FileExnt As String = .Cells(e.Row, .Columns("확장자").Index).Value,
-            FileOriginalAndDecomp As String = ""
+            CompressGubun As String = ""
             ' Uses the same extension-to-code mapping as the restore step, so the added row's tag
             ' selects the right file type.
             Select Case FileExnt
                 Case ".dtz"
-                    FileOriginalAndDecomp = "1"
+                    CompressGubun = "1"
                 Case ".ddz"
-                    FileOriginalAndDecomp = "2"
+                    CompressGubun = "2"
                 Case ".dbz"
-                    FileOriginalAndDecomp = "3"
+                    CompressGubun = "3"
             End Select
             With SprBokwonList.Sheets(0)
-                Call TableToBokwonMove(DBName, TblName, FileSize, ModifyDate, FilePath, FileOriginalAndDecomp)
+                Call TableToBokwonMove(DBName, TblName, FileSize, ModifyDate, FilePath, CompressGubun)
             End With
 
             Call DBTblListCheck()
@@ -564,7 +564,7 @@ Partial Public Class frmDumpRestore
         Return True
     End Function
 
-    Private Sub SprList_DragDrop(sender As Object, e As DragEventArgs) Handles SprBokwonList.DragDrop
+    Private Sub SprBokwonList_DragDrop(sender As Object, e As DragEventArgs) Handles SprBokwonList.DragDrop
         Dim DragFiles As String() = e.Data.GetData(DataFormats.FileDrop)
         If DragFiles.Length = 0 Then Return
         If Not BackupSet Is Nothing Then
@@ -578,7 +578,7 @@ Partial Public Class frmDumpRestore
         End If
     End Sub
 
-    Private Sub SprList_DragEnter(sender As Object, e As DragEventArgs) Handles SprBokwonList.DragEnter
+    Private Sub SprBokwonList_DragEnter(sender As Object, e As DragEventArgs) Handles SprBokwonList.DragEnter
         '''허용하는 것이 Drop되고 있는지 확인
         If e.Data.GetDataPresent(DataFormats.FileDrop) = True Then
             e.Effect = DragDropEffects.Copy

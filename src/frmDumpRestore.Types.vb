@@ -66,7 +66,7 @@ Partial Public Class frmDumpRestore
             Dim FileSize As String
             Dim DBPath As String
             Dim ModifyDate As Date
-            Dim Teh As String
+            Dim ext As String
             ' Only files whose name ends in dtz, ddz or dbz become rows; other files are skipped
             ' without advancing row, so filled rows stay contiguous.
             If Not (Strings.Right(DirectoryFile, 3) <> "dtz" And Strings.Right(DirectoryFile, 3) <> "ddz" And Strings.Right(DirectoryFile, 3) <> "dbz") Then
@@ -74,13 +74,13 @@ Partial Public Class frmDumpRestore
                 FileSize = GetFileSize(New FileInfo(DirectoryFile).Length)
                 DBPath = Path.GetDirectoryName(DirectoryFile)
                 ModifyDate = File.GetLastWriteTime(DirectoryFile)
-                Teh = Path.GetExtension(DirectoryFile)
+                ext = Path.GetExtension(DirectoryFile)
                 sv.Cells(row, colDict("DB명칭")).Value = dBName
                 sv.Cells(row, colDict("테이블명칭")).Value = TableName
                 sv.Cells(row, colDict("경로")).Value = DBPath
                 sv.Cells(row, colDict("파일크기")).Value = FileSize
                 sv.Cells(row, colDict("수정한날짜")).Value = ModifyDate
-                sv.Cells(row, colDict("확장자")).Value = Teh
+                sv.Cells(row, colDict("확장자")).Value = ext
                 row += 1
             End If
         End Sub
