@@ -547,8 +547,6 @@ Public Class UserBackupSetting
         If FormLoadChk = True Then SetTaskDisabled(chkUse.Checked)
     End Sub
     Private Sub SetTaskDisabled(SetBool As Boolean)
-        Dim MySet As New My.MySettings
-
         ' If no task exists under this name, nothing changes.
         Dim TaskName As String = "eClick백업" & SetNumber
         Using ts As New Microsoft.Win32.TaskScheduler.TaskService

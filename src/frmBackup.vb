@@ -16,7 +16,7 @@ Public Class frmBackup
                 End If
                 ' The INI key is the row index plus one, two digits: row 2 is saved as "03".
                 ' BackupRun reads these keys.
-                IniFile_Write(Application.StartupPath & "\suclient.ini", "백업설정", Format(Val(K + 1), "00"), S)
+                IniFile_Write(Application.StartupPath & "\suclient.ini", "백업설정", Format(K + 1, "00"), S)
             Next
         End With
 
@@ -28,8 +28,8 @@ Public Class frmBackup
 
         With sprSetup.Sheets(0)
             For K As Integer = 0 To .RowCount - 1
-                WSetText = IniFile_Read(Application.StartupPath & "\suclient.ini", "백업설정", Format(Val(K + 1), "00"))
-                .Cells(K, 1).Value = IIf(WSetText <> "", WSetText, "")
+                WSetText = IniFile_Read(Application.StartupPath & "\suclient.ini", "백업설정", Format(K + 1, "00"))
+                .Cells(K, 1).Value = WSetText
             Next
 
         End With

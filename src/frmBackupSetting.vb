@@ -123,8 +123,6 @@ Public Class frmBackupSetting
 
     Private Sub cmdSetDel_Click(sender As Object, e As EventArgs) Handles cmdSetDel.Click
 
-        Dim CurrName As String = TabSetting.TabPages(TabSetting.SelectedIndex).Text                 ' 현재 선택된 탭
-
         ' Deletion always targets the last tab, not the selected one. With four tabs this is
         ' "설정4", and the prompt names that tab.
         Dim LastName = "설정" + TabSetting.TabCount.ToString                                        ' 마지막 탭

@@ -38,8 +38,7 @@ Public Class frmDumpBackup
         Dim colItems As ManagementObjectCollection
         Dim objItem As ManagementObject
 
-        Dim i, CountProc As Integer
-        Dim fileCnt As Integer
+        Dim CountProc As Integer
         Dim pname As String
         Dim cmdLine As String
         Dim VerifyCmdStr As String
@@ -130,7 +129,7 @@ Public Class frmDumpBackup
                     End If
                     ' Date.MinValue marks an unset first date. It is set after the first run,
                     ' which was folder 1, so today is day 0 of the cycle.
-                    If Myset.FirstBackupDate = CDate("1/1/0001 12:00:00 AM") Then
+                    If Myset.FirstBackupDate = Date.MinValue Then
                         Myset.FirstBackupDate = Date.Today
                         Myset.Save()
                     End If
@@ -147,7 +146,6 @@ FINISH2:
     Private Function BackupSettingRead(ByVal Arg As Integer) As Boolean
         Dim DataStr() As String
         Dim tmpStr() As String
-        Dim tmpStr2() As String
         Dim CntSet As Integer
         Dim CntSet2 As Integer
         With BackupSet
@@ -266,7 +264,6 @@ FINISH2:
         ' dayNow is always "sun", so there is one hosbackupcheck row per setting, port, database
         ' and table, whatever the weekday.
         Dim dayNow As String = "sun"
-        Dim UpdateTimeOld As Date = Nothing
         Dim FileUpdateTime As Date
         Dim currentYYYYmmDDTime As String
         Dim FileUpdateTime2 As Date
@@ -350,15 +347,10 @@ FINISH2:
         Dim ListDB As New List(Of String)
         Call DBListRead(BackupSet.Backuplist, ListDB)
         Dim listDbCount As Integer = ListDB.Count()
-        Dim currentDB As Integer = 0
         Dim StrSQL As String
-        Dim MyTable, MyTable2 As DataTable
+        Dim MyTable As DataTable
         MyTable = Nothing
-        MyTable2 = Nothing
-        Dim p As New Process
         Dim weekTitle As String = WeekdayName(Weekday(Date.Now, FirstDayOfWeek.Sunday), False, FirstDayOfWeek.Sunday)
-        Dim DateNow As Date = Date.Now 'Date.Now로 통일한다.
-        Dim DateDay As String = DateNow.ToString("dd")
         Dim BkIP As String = setR.Server
         Dim BkPort As String = setR.Port
 
@@ -366,20 +358,15 @@ FINISH2:
         Dim BkStartTime As String = ""
         Dim ErrMsg As String = ""
         Dim dumpExtension As String = ""
-        Dim SendGbn As String = ""
         Dim settingBackupPath As String = ""
         Dim resultBackupPath As String = ""
         Dim settingCopyPath As String = ""
         Dim errMessage As String = ""
-        Dim CompleteDblist As String = ""
-        Dim TableFlag As Integer = 0
         Dim CompleteCompareDB As String = ""
         Dim CompleteDbCnt As Integer = 0
         Dim CompleteCnt As Integer = 0
         Dim CompleteBeforeFlag As Boolean = False
         Dim backupStopCompleteTime As Date = DateTime.Now
-        Dim backupStopTime As String = ""
-        Dim folderLocation As String = ""
         Dim backupLogFolder As String = ""
         Dim elapsedTime As String = ""
         ' For example, a setting of 512M gives "--max_allowed_packet=512M". Blank adds nothing.
@@ -504,7 +491,6 @@ FINISH2:
                             ' For example, 3 of 8 databases done gives Int(37.5) = 37.
                             Bar.Value = Int(CompleteCnt / listDbCount * 100)
                             NotifyIcon.Text = "eClick 백업 (설정" & Arguments & "번 백업)이 진행중입니다. (" & Int(CompleteCnt / listDbCount * 100) & "% 진행중)"
-                            TableFlag += 1
                         End If
                         If CompleteCompareDB = "" Then
                             CompleteCompareDB = itemData
@@ -559,7 +545,6 @@ FINISH2:
                                         Dim tmpDumpPath As String = diDumpTemp.FullName & "\" & itemData & "\" & tableName & ".sql"
                                         ''' 백업경로 dte파일
                                         Dim dumpFilePath As String = diDump.FullName & "\" & tableName & "." & dumpExtension
-                                        Dim tableTime As Date = Nothing
                                         Dim tblEngin As String = Trim(rw("engine") & "")
                                         Dim tableOption As String = GetTableEngineOption(tblEngin)
                                         Dim tmpUpdateTime As Date = Date.MinValue
@@ -633,7 +618,6 @@ FINISH2:
                                 CompleteCnt += 1
                                 Bar.Value = Int(CompleteCnt / listDbCount * 100)
                                 NotifyIcon.Text = "eClick 백업 (설정" & Arguments & "번 백업)이 진행중입니다. (" & Int(CompleteCnt / listDbCount * 100) & "% 진행중)"
-                                TableFlag += 1
                             End If
                         Else
                             Dim tmpDump1 As DirectoryInfo = New DirectoryInfo(diDumpTemp.FullName & "\" & itemData)
@@ -696,7 +680,6 @@ FINISH2:
                                 CompleteCnt += 1
                                 Bar.Value = Int(CompleteCnt / listDbCount * 100)
                                 NotifyIcon.Text = "eClick 백업 (설정" & Arguments & "번 백업)이 진행중입니다. (" & Int(CompleteCnt / listDbCount * 100) & "% 진행중)"
-                                TableFlag += 1
                             End If
                         End If
                         If CompleteCompareDB = "" Then
@@ -1134,7 +1117,7 @@ FINISH2:
     ''' first backup 12 days ago gives 12 mod 5 = 2, so folder 3. An unset date gives 1.
     ''' </summary>
     Private Sub DaySunseoCalculate(ByVal DayTerm As String, ByRef FolderDay As Integer, ByVal BackupPath As String)
-        If Myset.FirstBackupDate = CDate("1/1/0001 12:00:00 AM") Then
+        If Myset.FirstBackupDate = Date.MinValue Then
             FolderDay = 1
             Exit Sub
         End If

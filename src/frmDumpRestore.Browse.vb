@@ -44,7 +44,6 @@ Partial Public Class frmDumpRestore
         BackupSettingRead()
         ButtonVisible()
 
-        Dim ReadSettingList = Myset.SettingList
         FormLoadChk = True
         SpreadSetCursor(Me)
 
@@ -124,7 +123,6 @@ Partial Public Class frmDumpRestore
 
     Private Sub BackupDayRead(ByVal Gubun As String)
 
-        Dim OptDate() As RadioButton = {OptBackupDay1, OptBackupDay2, OptBackupDay3, OptBackupDay4, OptBackupDay5, OptBackupDay6, OptBackupDay7, OptBackupDay8, OptBackupDay9, OptBackupDay10}
         BackupDayReadClear()
         If BackupSet Is Nothing = False Then
 

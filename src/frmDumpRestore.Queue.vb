@@ -14,7 +14,6 @@ Partial Public Class frmDumpRestore
     ''' </summary>
     Private Sub BokwonListAdd(DirectoryFile As String)
         Dim CompressGubun As String = ""
-        Dim SV As SheetView = SprBokwonList.Sheets(0)
         Dim ext As String
         Dim DBName As String
         Dim FileSize As String
@@ -252,8 +251,6 @@ Partial Public Class frmDumpRestore
     ''' compression code is kept in the row Tag, not in a cell.
     ''' </summary>
     Private Sub TableToBokwonMove(ByVal DBName As String, ByVal TblName As String, ByVal FileSize As String, ByVal ModifyDate As String, ByVal Path As String, Optional ByVal CompressGubun As String = "")
-        Dim SV As SheetView = SprTableList.Sheets(0)
-
         If _fileChecker.IsExists(DBName, TblName) Then Exit Sub
 
         _fileChecker.Add(DBName, TblName)

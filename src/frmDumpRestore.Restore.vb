@@ -269,9 +269,9 @@ Partial Public Class frmDumpRestore
                     Call ControlEnabled(True)
                     Return
                 End If
-                ' This is the divisor for the overall percentage and is capped at 4.
-                If btsList.Count > 4 Then
-                    Me.ThreadTotalCnt = 4
+                ' This is the divisor for the overall percentage and is capped at ThreadCnt.
+                If btsList.Count > ThreadCnt Then
+                    Me.ThreadTotalCnt = ThreadCnt
                 Else
                     Me.ThreadTotalCnt = btsList.Count
                 End If
