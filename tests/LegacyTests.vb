@@ -1,7 +1,7 @@
 Imports System.Security.Cryptography
 Imports Microsoft.Win32.TaskScheduler
 
-''' <summary>Jobs 9 to 12: the legacy file backup (C and 1), the legacy dump backup settings (D), damaged settings.</summary>
+''' <summary>The legacy file backup (C and 1), the legacy dump backup settings (D), damaged settings.</summary>
 Public Class LegacyTests
     Private Shared ReadOnly Day As String = Date.Now.ToString("ddd", Globalization.CultureInfo.InvariantCulture)
 

@@ -1,6 +1,6 @@
 Imports FarPoint.Win.Spread
 
-''' <summary>Jobs 1 to 3: the restore window (frmDumpRestore), on a backup made by the scheduled backup.</summary>
+''' <summary>The restore window (frmDumpRestore), on a backup made by the scheduled backup.</summary>
 Public Class RestoreWindowTests
     Private Shared ReadOnly Backup As New Lazy(Of String)(Function()
                                                                Db.MakeSampleDatabase()

@@ -1,4 +1,4 @@
-''' <summary>Job 4: the scheduled dump backup A&lt;n&gt; (frmDumpBackup).</summary>
+''' <summary>The scheduled dump backup A&lt;n&gt; (frmDumpBackup).</summary>
 Public Class ScheduledBackupTests
     ''' <summary>Starts setting n's backup as Sub main does for "A&lt;n&gt;".</summary>
     Friend Shared Sub RunScheduled(n As Integer)

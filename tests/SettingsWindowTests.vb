@@ -1,6 +1,6 @@
 Imports Microsoft.Win32.TaskScheduler
 
-''' <summary>Jobs 5 to 8: the backup settings window B (frmBackupSetting with UserBackupSetting tabs).</summary>
+''' <summary>The backup settings window B (frmBackupSetting with UserBackupSetting tabs).</summary>
 Public Class SettingsWindowTests
     Private Shared Function Saved() As Specialized.StringCollection
         Return New Global.evleDor.My.MySettings().SettingList
