@@ -297,7 +297,8 @@ Partial Public Class frmDumpRestore
     End Sub
 
     Private Sub threadCtr_IsThreadAllEnded() Handles threadCtr.IsAllThreadEnded
-        Call Msg("복원이 완료되었습니다.", MessageBoxButtons.OK, 1, "")
+        ' The box opens on the UI thread, like every other update of the window.
+        Invoke(New MethodInvoker(Sub() Msg("복원이 완료되었습니다.", MessageBoxButtons.OK, 1, "")))
         Invoke(New ThreadControlEnabled(AddressOf ThreadControlEnable), True)
         ' The ended counter is reset so the next run counts its threads from zero.
         Me.threadCtr.threadEndedCount = 0
